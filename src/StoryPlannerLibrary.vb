@@ -380,7 +380,7 @@ Partial Public Class StoryPlannerLibrary
     ''' </summary>
     Public Sub help()
         Dim strAppFolder As String = AppFolder()
-        Help.ShowHelp(Me, strAppFolder & "helpfiles\StoryPlannerTools.chm")
+        System.Windows.Forms.Help.ShowHelp(Me, strAppFolder & "helpfiles\StoryPlannerTools.chm")
 
     End Sub
 

@@ -771,6 +771,21 @@ Partial Public Class wrdAppl
             laoDoc.Selection.End = intEnd
         End Sub
 
+        ' The document's last paragraph when it is empty, else a new empty one added at the end.
+        Public Function ReturnEmptyParagraphAtDocEnd() As Global.Microsoft.Office.Interop.Word.Paragraph
+            Dim parasAll As Microsoft.Office.Interop.Word.Paragraphs = laoDoc.ActiveDocument.Content.Paragraphs
+            If parasAll(parasAll.Count).Range.Text <> vbCr Then
+                AddEmptyParagraphAtDocEnd()
+            End If
+            Return parasAll(parasAll.Count)
+        End Function
+
+        ' Frames a note: a horizontal line (an inline shape) at the start of the paragraph.
+        Public Sub InsertHorizontalLine(ByRef paraToFrame As Global.Microsoft.Office.Interop.Word.Paragraph)
+            Dim rngLine As Microsoft.Office.Interop.Word.Range = laoDoc.ActiveDocument.Range(paraToFrame.Range.Start, paraToFrame.Range.Start)
+            rngLine.InlineShapes.AddHorizontalLineStandard(rngLine)
+        End Sub
+
         Public Sub SetParagraphRangeSuperscript(ByRef paraWithRangeToChange As Global.Microsoft.Office.Interop.Word.Paragraph, _
                 ByVal pintStart As Integer, ByVal pintEnd As Integer, ByVal pblnTorF As Boolean)
             ' Offsets are relative to the paragraph start; for example, a paragraph at 120 with 3
