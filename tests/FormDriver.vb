@@ -1,0 +1,59 @@
+''' <summary>Reaches the windows the library opens on its own threads, as a user's clicks would.</summary>
+Public Module FormDriver
+
+    ''' <summary>Waits until the condition holds, failing the test after the time given.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20)
+        Dim deadline As Date = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > deadline Then Throw New TimeoutException("condition not met in " & seconds & " s")
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>A private field of an object, such as the form a library call opened.</summary>
+    Public Function Field(owner As Object, name As String) As Object
+        Dim info As Reflection.FieldInfo = Nothing
+        Dim type As Type = owner.GetType()
+        Do While info Is Nothing AndAlso type IsNot Nothing
+            info = type.GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+            type = type.BaseType
+        Loop
+        Return info.GetValue(owner)
+    End Function
+
+    ''' <summary>Waits for the library to open a window (kept in one of its fields) and shows it.</summary>
+    Public Function OpenedForm(owner As Object, fieldName As String) As Form
+        Dim opened As Form = Nothing
+        WaitFor(Function()
+                    opened = TryCast(Field(owner, fieldName), Form)
+                    Return opened IsNot Nothing AndAlso opened.IsHandleCreated AndAlso opened.Visible
+                End Function)
+        Return opened
+    End Function
+
+    ''' <summary>Runs an action on the window's own thread and waits for it.</summary>
+    Public Sub OnUi(form As Form, action As Action)
+        form.Invoke(action)
+    End Sub
+
+    ''' <summary>A control of a window found by name, anywhere in it.</summary>
+    Public Function Control(form As Form, name As String) As Control
+        Return form.Controls.Find(name, True).First()
+    End Function
+
+    ''' <summary>Clicks a button of the window on its own thread.</summary>
+    Public Sub Click(form As Form, buttonName As String)
+        OnUi(form, Sub() DirectCast(Control(form, buttonName), Button).PerformClick())
+    End Sub
+
+    ''' <summary>A Word stand-in holding a new document with these paragraphs.</summary>
+    Public Function WordWith(ParamArray paragraphs As String()) As Microsoft.Office.Interop.Word.Application
+        Dim word As New Microsoft.Office.Interop.Word.Application()
+        word.Documents.Add()
+        Dim file As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(file, paragraphs)
+        word.Selection.InsertFile(file)
+        IO.File.Delete(file)
+        Return word
+    End Function
+End Module
