@@ -32,7 +32,7 @@ Public Class DeleteStructureDialog
 
     End Sub
 
-    Private mstrListToDelete() As String
+    Private mstrListToDelete() As String = {}
     Public ReadOnly Property ListToDelete() As String()
         Get
             ListToDelete = mstrListToDelete
@@ -45,7 +45,7 @@ Public Class DeleteStructureDialog
             If Not mcbNames Is Nothing Then
                 For i = 0 To mcbNames.Length - 1
                     If mcbNames(i).Checked Then
-                        ' The array grows by one per checked box, so ListToDelete stays Nothing
+                        ' The array grows by one per checked box, so ListToDelete stays empty
                         ' when nothing is checked or no names were passed.
                         ReDim Preserve mstrListToDelete(iCount)
                         mstrListToDelete(iCount) = mcbNames(i).Text
