@@ -117,6 +117,55 @@ Partial Public Class PlotForm
         StyleToInt = lintResult
     End Function
 
+    ''' <summary>
+    ''' Writes the plot's sections, in order, after the paragraph holding the cursor. A section's
+    ''' title becomes a heading read against the cursor paragraph's heading level in a structure
+    ''' document (1 in any other): PHL the same, HLS one deeper, HLP one shallower, kept within 1
+    ''' to 9; NHL writes no heading. Its text follows as Normal paragraphs.
+    ''' </summary>
+    Private Sub btnMerge_Click(sender As Object, e As EventArgs)
+        Dim lplPlot As Plot = gPlots.Item(PlotName)
+        mintSelectionStart = maoWord.Selection.Start
+        mintSelectionEnd = maoWord.Selection.End
+        Dim lintBaseLevel As Integer = 1
+        Dim lintCursor As Integer
+        Dim lintParaIndex As Integer
+        Dim lblnStructure As Boolean = IsStructure()
+        Dim lparaCursor As Word.Paragraph = rtbEdit.GetCursorsParagraph(lintCursor, lintParaIndex)
+        Dim lstyCursor As Word.Style = lparaCursor.Style
+        If lblnStructure Then lintBaseLevel = StyleToInt(lstyCursor)
+
+        pbarPlot.InitBar(0, lplPlot.plPlotSections.Count, 0, True)
+        For lintSection As Integer = 0 To lplPlot.plPlotSections.Count - 1
+            Dim lpsSection As PlotSection = lplPlot.plPlotSections(lintSection)
+            Dim lstrParas As New List(Of String)
+            Dim lstrStyles As New List(Of String)
+            If lpsSection.intTitleLevel >= -1 And lpsSection.intTitleLevel <= 1 Then
+                lstrParas.Add(lpsSection.strTitle)
+                lstrStyles.Add("Heading " & Math.Min(9, Math.Max(1, lintBaseLevel + lpsSection.intTitleLevel)))
+            End If
+            ' The section text ends with the file's line break.
+            For Each lstrLine As String In lpsSection.strSectionText.Trim().Split({vbCrLf, vbLf}, StringSplitOptions.None)
+                lstrParas.Add(lstrLine)
+                lstrStyles.Add("Normal")
+            Next
+            For lintPara As Integer = 0 To lstrParas.Count - 1
+                ' A new paragraph in front of the one after the last written (at the document end
+                ' when there is none).
+                lintParaIndex += 1
+                Dim lparaNew As Word.Paragraph = rtbEdit.CreateNewParagraph(rtbEdit.GetParagraphs()(lintParaIndex))
+                lparaNew.Style = lstrStyles(lintPara)
+                rtbEdit.InsertTextIntoParagraph(lparaNew, 0, lstrParas(lintPara))
+            Next
+            pbarPlot.BarValue(lintSection + 1)
+            pbarPlot.BarRefresh()
+        Next
+
+        maoWord.Selection.Start = mintSelectionStart
+        maoWord.Selection.End = mintSelectionEnd
+        mblnModified = True
+    End Sub
+
     Private Sub btnExit_Click(sender As System.Object, e As System.EventArgs) Handles btnExit.Click
         Me.Hide()
         Me.Close()

@@ -4,8 +4,3 @@ Partial Class FootNoteForm
         Throw New NotImplementedException()
     End Sub
 End Class
-Partial Class PlotForm
-    Private Sub btnMerge_Click(sender As Object, e As EventArgs)
-        Throw New NotImplementedException()
-    End Sub
-End Class
