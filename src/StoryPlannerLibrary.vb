@@ -340,7 +340,7 @@ Partial Public Class StoryPlannerLibrary
                 gthdPlot.SetApartmentState(ApartmentState.STA)
                 gthdPlot.Start()
                 mobjThread.trackThreads(gthdPlot)
-            ElseIf Not mfrmPlot Is Nothing Then
+            ElseIf mfrmPlot Is Nothing Then
                 gthdPlot = New Thread(AddressOf showPlotForm)
                 gthdPlot.Start()
                 mobjThread.trackThreads(gthdPlot)
@@ -363,6 +363,7 @@ Partial Public Class StoryPlannerLibrary
             mfrmPlot.tbPlotDescription.Text = mstrPlotOverview
             mfrmPlot.PlotName = mstrPlot
             mfrmPlot.ShowDialog()
+            mfrmPlot = Nothing
         Catch
             mfrmPlot.Close()
             mfrmPlot = Nothing
