@@ -178,7 +178,7 @@ Partial Public Class StoryPlannerLibrary
         ' match what the caller passes.
         Select Case strBodyLanguage
             Case "Amused" : Return 0
-            Case "Angry/Agressive" : Return 1
+            Case "Angry/Aggressive" : Return 1
             Case "Annoyed" : Return 2
             Case "Anxious" : Return 3
             Case "Attentive" : Return 4
@@ -188,7 +188,7 @@ Partial Public Class StoryPlannerLibrary
             Case "Confused" : Return 8
             Case "Contempt/Superiority" : Return 9
             Case "Cynical/Sarcastic/Bitter" : Return 10
-            Case "Decepive" : Return 11
+            Case "Deceptive" : Return 11
             Case "Defensive" : Return 12
             Case "Desiring" : Return 13
             Case "Disbelieving" : Return 14
