@@ -21,13 +21,17 @@ Public Module FormDriver
         Return info.GetValue(owner)
     End Function
 
-    ''' <summary>Waits for the library to open a window (kept in one of its fields) and shows it.</summary>
+    ''' <summary>
+    ''' Waits for the library to open a window (kept in one of its fields) and for its message
+    ''' loop: Mono shows a dialog before ShowDialog's loop runs, and a click before that is lost.
+    ''' </summary>
     Public Function OpenedForm(owner As Object, fieldName As String) As Form
         Dim opened As Form = Nothing
         WaitFor(Function()
                     opened = TryCast(Field(owner, fieldName), Form)
                     Return opened IsNot Nothing AndAlso opened.IsHandleCreated AndAlso opened.Visible
                 End Function)
+        WaitFor(Function() opened.Invoke(New Func(Of Boolean)(Function() System.Windows.Forms.Application.MessageLoop)))
         Return opened
     End Function
 

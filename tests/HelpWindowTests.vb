@@ -2,18 +2,10 @@
 ''' characters and dramatic elements.</summary>
 Public Class HelpWindowTests
 
-    ''' <summary>The window the library keeps in the field, once its modal loop runs: Mono shows it
-    ''' before ShowDialog's loop starts, and a click taken in between leaves that loop spinning.</summary>
-    Private Function ShownWindow(library As StoryPlannerLibrary, fieldName As String) As Form
-        Dim window As Form = FormDriver.OpenedForm(library, fieldName)
-        FormDriver.WaitFor(Function() window.Invoke(New Func(Of Boolean)(Function() System.Windows.Forms.Application.MessageLoop)))
-        Return window
-    End Function
-
     ''' <summary>Checks the title of the window the library keeps in the field and returns its text,
     ''' then closes it with Exit.</summary>
     Private Function WindowText(library As StoryPlannerLibrary, fieldName As String, title As String) As String
-        Dim window As Form = ShownWindow(library, fieldName)
+        Dim window As Form = FormDriver.OpenedForm(library, fieldName)
         Dim text As String = Nothing
         FormDriver.OnUi(window, Sub() text = window.Text & vbLf & FormDriver.Control(window, "tbShowHelp").Text)
         FormDriver.Click(window, "btnExit")
@@ -110,7 +102,7 @@ Public Class HelpWindowTests
     Public Sub ASecondNameOfTheSameKindReplacesTheWindow()
         Dim library As New StoryPlannerLibrary()
         library.DisplayEmotion("Anger")
-        Dim first As Form = ShownWindow(library, "mfrmEmotion")
+        Dim first As Form = FormDriver.OpenedForm(library, "mfrmEmotion")
         library.DisplayEmotion("Fear")
         Assert.False(first.Visible)
         Assert.StartsWith("FEAR" & vbCrLf, WindowText(library, "mfrmEmotion", "Emotion: Fear"))
