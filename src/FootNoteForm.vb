@@ -139,6 +139,20 @@ Public Class FootNoteForm
         mdocAllParagraphs = rtbEdit.GetParagraphs()
         rtbEdit.AddEmptyParagraphAtDocEnd()
 
+        InsertNoteAtCursor(tbINnbr.Text, "", False)
+
+        rtbEdit.GiveWordFocus()
+
+    End Sub
+
+    ''' <summary>
+    ''' The Insert Note steps, shared by the Insert click and InsertEbookNotes: the number at the
+    ''' cursor, then the note paragraph holding the number, a space and pstrNoteText, framed by
+    ''' horizontal lines (and followed by an empty paragraph when pblnBlankLine is set), the cursor
+    ''' left in it and the number incremented. mdocAllParagraphs must be fetched before this is
+    ''' called.
+    ''' </summary>
+    Private Sub InsertNoteAtCursor(pstrNoteIndicator As String, pstrNoteText As String, pblnBlankLine As Boolean)
             Dim lngStartNote As Integer = 0
             Dim lngRngIndexMkr As Integer = 0
             Dim pagrFootParaNote As Microsoft.Office.Interop.Word.Paragraph
@@ -148,42 +162,14 @@ Public Class FootNoteForm
             ' Cursor position within its paragraph. For example, a paragraph starting at 100 with
             ' the cursor at 112 gives 12, so a marker "3" is superscripted from 12 to 13.
             Dim pintOffset As Integer = lngStartNote - pagrFootParaNote.Range.Start
-            Dim pstrNoteIndicator As String
-            pstrNoteIndicator = tbINnbr.Text
             rtbEdit.InsertTextIntoParagraph(pagrFootParaNote, lngStartNote - pagrFootParaNote.Range.Start, pstrNoteIndicator)
             rtbEdit.SetParagraphRangeSuperscript(pagrFootParaNote, pintOffset, pintOffset + pstrNoteIndicator.Length, True)
 
 
 
             ' Insert new indicator before following blank line if one.
-            Dim pintNextNdx As Integer = 2
             Dim pagrNextPara As Microsoft.Office.Interop.Word.Paragraph
-        ' This indexes the paragraph collection fetched before the empty paragraph was added at
-        ' the document end.
-        pagrNextPara =  mdocAllParagraphs(lngRngIndexMkr + 1)
-        If Not pagrNextPara.Range.InlineShapes.Count = 0 Then
-
-            Dim mblnPngFound As Boolean = True
-            Dim mblnCurrentIndicator As Boolean = False
-            ' mblnPngFound describes the paragraph from the previous pass, while the superscript
-            ' test checks the newly fetched one. The walk stops at the first paragraph after an
-            ' inline shape that does not begin in superscript.
-            Do
-                If Not pagrNextPara.Range.InlineShapes.Count = 0 Then
-                    mblnPngFound = True
-                Else
-                    mblnPngFound = False
-                End If
-                pagrNextPara = mdocAllParagraphs(lngRngIndexMkr + pintNextNdx)
-                ' If you hit the end without finding a markble char exit.
-                If pagrNextPara Is Nothing Then Exit Do
-                ' If found a marker see if its a current marker
-                If mblnPngFound Then
-                    mblnCurrentIndicator = Not rtbEdit.IsRangeSuperscript(pagrNextPara, 0, 1)
-                End If
-                pintNextNdx += 1
-            Loop Until mblnCurrentIndicator And mblnPngFound ' Look for an indicator that is not already Superscripted.
-        End If
+        pagrNextPara = GetNextParagraph(lngRngIndexMkr)
 
         If pagrNextPara Is Nothing Then
             rtbEdit.InsertTextIntoParagraph(pagrFootParaNote, 0, vbCr)
@@ -196,13 +182,14 @@ Public Class FootNoteForm
             ' The note opens with the marker and a space. For "12 ", characters 0 to 2 are
             ' superscript and the space at 2 to 3 is set back to normal, so typed note text is not
             ' raised.
-            rtbEdit.InsertTextIntoParagraph(pagrFootNote, 0, pstrNoteIndicator & " ")
+            rtbEdit.InsertTextIntoParagraph(pagrFootNote, 0, pstrNoteIndicator & " " & pstrNoteText)
             rtbEdit.SetParagraphRangeSuperscript(pagrFootNote, 0, pstrNoteIndicator.Length, True)
             rtbEdit.SetParagraphRangeSuperscript(pagrFootNote, pstrNoteIndicator.Length, pstrNoteIndicator.Length + 1, False)
 
             ' Frame The new Note paragraph and followin dummy para with horizontal lines
             rtbEdit.InsertHorizontalLine(pagrFootNote)
             rtbEdit.InsertHorizontalLine(pagrNextPara)
+        If pblnBlankLine Then rtbEdit.CreateNewParagraph(pagrNextPara)
 
         ' Set Cursor just before nearest horisontal line
         rtbEdit.SetCursorInParagraph(pagrFootNote.Range.End - 1)
@@ -211,11 +198,10 @@ Public Class FootNoteForm
         If IsNumeric(pstrNoteIndicator) Then
             Dim num As Integer = System.Convert.ToInt32(pstrNoteIndicator)
             num += 1
-            tbINnbr.Text = num.ToString()
+            ' Sent to the UI thread, since InsertEbookNotes runs on the InsertFromFile thread.
+            Me.Invoke(New MethodInvoker(Sub() tbINnbr.Text = num.ToString()))
             mintNoteNumber = num
         End If
-
-        rtbEdit.GiveWordFocus()
 
     End Sub
 
@@ -342,8 +328,9 @@ Public Class FootNoteForm
         End If
     End Sub
     ''' <summary>
-    ''' Uses the same forward walk as the Insert Note click. mdocAllParagraphs must be fetched
-    ''' before this is called.
+    ''' The forward walk of the Insert Note steps: past note paragraphs, it stops at the first
+    ''' paragraph after an inline shape that does not begin in superscript. mdocAllParagraphs must
+    ''' be fetched before this is called.
     ''' </summary>
     Private Function GetNextParagraph(pintCurrentNdx As Integer) As Microsoft.Office.Interop.Word.Paragraph
 
@@ -379,6 +366,44 @@ Public Class FootNoteForm
         GetNextParagraph = pagrNextPara
 
     End Function
+    ''' <summary>
+    ''' Runs on the InsertFromFile thread, in document order. Each phrase is found again, since the
+    ''' notes before it have moved it, searching from the end of the phrase before it (so the note
+    ''' texts of earlier paragraphs are passed over), and gets the Insert Note steps with the
+    ''' current number.
+    ''' </summary>
+    Private Sub InsertEbookNotes(ByRef psdFootnoteDetail As SortedDictionary(Of Integer, FootNoteForm.footnoteDetail))
+
+        ' First set up the progress bar
+        ShowNbrToCount(psdFootnoteDetail.Count.ToString)
+        ShowCountHeading("eBook Notes")
+        pbarFootnote.InitBar(0, 100, 0, True)
+
+        Dim pintCounter As Integer = 1
+        Dim pintSearchFrom As Integer = 0
+        Dim pintRangeStart As Integer
+        Dim pintRangeEnd As Integer
+
+        For Each pfntDetail In psdFootnoteDetail.Values
+
+            rtbEdit.FindInDoc(pintSearchFrom, pfntDetail.strFootnotePhrase, pintRangeStart, pintRangeEnd)
+
+            If pintRangeStart < 0 Then
+                MsgBox("Phrase '" & pfntDetail.strFootnotePhrase & "' does not exist in document.")
+            Else
+                rtbEdit.SetCursorInParagraph(pintRangeEnd)
+                InsertNoteAtCursor(mintNoteNumber.ToString, pfntDetail.strFootnoteText, cbBlankLine.Checked)
+                pintSearchFrom = pintRangeEnd
+            End If
+
+            ' Update counter and progress bar
+            ProgressUpdate(pintCounter.ToString, 100 * pintCounter / psdFootnoteDetail.Count)
+
+            pintCounter = pintCounter + 1
+
+        Next
+
+    End Sub
     Private Sub InsertHardcopyNotes(ByRef pdicNotes As Dictionary(Of String, String))
 
         Dim intParaCount As Integer
