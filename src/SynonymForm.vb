@@ -260,7 +260,7 @@ Public Class SynonymForm
             'Find out how many more pages there are
             'Recreate the page up to but not including the end section tag</section>
             'Get the synonym page
-            strPage = web_client.DownloadString("https://thesaurus.com/browse/" & pstrSearchWord.ToLower.Trim & strNextPageQueryString)
+            strPage = web_client.DownloadString(My.Settings.ThesaurusAddress & pstrSearchWord.ToLower.Trim & strNextPageQueryString)
             Dim n As Integer = strPage.IndexOf(strNextButtonCaption)
             If n >= 0 Then
                 ' The cut point is 20 characters past the start of "NEXT</a>", twice the length of
