@@ -50,6 +50,19 @@ Public Module FormDriver
         OnUi(form, Sub() DirectCast(Control(form, buttonName), Button).PerformClick())
     End Sub
 
+    ''' <summary>Waits for one of the library's message boxes, closes it and returns its text.</summary>
+    Public Function CloseMessageBox() As String
+        Dim box As Form = Nothing
+        WaitFor(Function()
+                    box = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToArray().
+                        FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                    Return box IsNot Nothing
+                End Function)
+        Dim text As String = CStr(Field(box, "msgbox_text"))
+        OnUi(box, Sub() box.Close())
+        Return text
+    End Function
+
     ''' <summary>A Word stand-in holding a new document with these paragraphs.</summary>
     Public Function WordWith(ParamArray paragraphs As String()) As Microsoft.Office.Interop.Word.Application
         Dim word As New Microsoft.Office.Interop.Word.Application()

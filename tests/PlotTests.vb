@@ -88,17 +88,4 @@ Public Class PlotTests
         Return word.ActiveDocument.Content.Paragraphs.Cast(Of Paragraph)().
             Select(Function(p) CStr(p.Style.NameLocal) & ": " & p.Range.Text.TrimEnd(ControlChars.Cr)).ToArray()
     End Function
-
-    ''' <summary>Waits for a message box, closes it and returns its text.</summary>
-    Private Function CloseMessageBox() As String
-        Dim box As Form = Nothing
-        WaitFor(Function()
-                    box = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().
-                        FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
-                    Return box IsNot Nothing
-                End Function)
-        Dim text As String = Field(box, "msgbox_text")
-        OnUi(box, Sub() box.Close())
-        Return text
-    End Function
 End Class

@@ -30,13 +30,7 @@ Public Class StructureTests
 
     ''' <summary>Waits for the call's closing message box, closes it, waits for the call to end and gives the message.</summary>
     Private Shared Function Message(worker As Threading.Thread) As String
-        Dim box As Form = Nothing
-        WaitFor(Function()
-                    box = Windows.Forms.Application.OpenForms.Cast(Of Form)().ToArray().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
-                    Return box IsNot Nothing
-                End Function)
-        Dim text As String = CStr(Field(box, "msgbox_text"))
-        OnUi(box, Sub() box.Close())
+        Dim text As String = CloseMessageBox()
         worker.Join()
         Return text
     End Function
