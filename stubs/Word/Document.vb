@@ -290,7 +290,7 @@ Namespace Microsoft.Office.Interop.Word
                     j += 1
                     If c = ControlChars.Cr Then Exit Do
                     If c = "."c OrElse c = "!"c OrElse c = "?"c Then
-                        Do While j < text.Length AndAlso ".!?""')]”’".IndexOf(text(j)) >= 0
+                        Do While j < text.Length AndAlso (".!?""')]" & ChrW(8221) & ChrW(8217)).IndexOf(text(j)) >= 0
                             j += 1
                         Loop
                         Do While j < text.Length AndAlso text(j) = " "c
