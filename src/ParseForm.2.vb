@@ -796,7 +796,7 @@ Partial Public Class ParseForm
     ''' late-bound.
     ''' </summary>
     Private Sub btnTA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-       Handles btnTA4.Click, btnTA5.Click, btnTA6.Click, btnTA7.Click, btnTA8.Click, btnTA9.Click, btnTA10.Click, btnTA11.Click
+       Handles btnTA4.Click, btnTA5.Click, btnTA6.Click, btnTA7.Click, btnTA8.Click, btnTA9.Click, btnTA10.Click, btnTA11.Click, btnTA12.Click
         'Common user helps
         Dim intCounter As Integer
         Dim intNdx As Integer
@@ -822,7 +822,7 @@ Partial Public Class ParseForm
         End If
     End Sub
     Private Sub btnTA_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
-   Handles btnTA4.MouseDown, btnTA5.MouseDown, btnTA6.MouseDown, btnTA7.MouseDown, btnTA8.MouseDown, btnTA9.MouseDown, btnTA10.MouseDown, btnTA11.MouseDown
+   Handles btnTA4.MouseDown, btnTA5.MouseDown, btnTA6.MouseDown, btnTA7.MouseDown, btnTA8.MouseDown, btnTA9.MouseDown, btnTA10.MouseDown, btnTA11.MouseDown, btnTA12.MouseDown
 
         Dim MyDialog As New ColorDialog
         Dim intBtnNdx As Integer
@@ -838,7 +838,7 @@ Partial Public Class ParseForm
 
     End Sub
     Private Sub btnTA_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) _
-          Handles btnTA4.MouseHover, btnTA5.MouseHover, btnTA6.MouseHover, btnTA7.MouseHover, btnTA8.MouseHover, btnTA9.MouseHover, btnTA10.MouseHover, btnTA11.MouseHover
+          Handles btnTA4.MouseHover, btnTA5.MouseHover, btnTA6.MouseHover, btnTA7.MouseHover, btnTA8.MouseHover, btnTA9.MouseHover, btnTA10.MouseHover, btnTA11.MouseHover, btnTA12.MouseHover
         If cbRolloverHelp.Checked Then
             ' Selecting the button gives it focus while its hint is shown.
             CType(sender, Button).Select()
@@ -848,7 +848,7 @@ Partial Public Class ParseForm
         End If
     End Sub
     Private Sub btnTA_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) _
-     Handles btnTA4.MouseLeave, btnTA5.MouseLeave, btnTA6.MouseLeave, btnTA7.MouseLeave, btnTA8.MouseLeave, btnTA9.MouseLeave, btnTA10.MouseLeave, btnTA11.MouseLeave
+     Handles btnTA4.MouseLeave, btnTA5.MouseLeave, btnTA6.MouseLeave, btnTA7.MouseLeave, btnTA8.MouseLeave, btnTA9.MouseLeave, btnTA10.MouseLeave, btnTA11.MouseLeave, btnTA12.MouseLeave
         tbRollover.Visible = False
         tbRollover.Text = ""
     End Sub
