@@ -922,8 +922,7 @@ Partial Public Class ParseForm
                 If pintStart + intLength = pintEnd Then
                     'End of Document
                     blnEnd = True
-                End If
-                If Not rtbEdit.IsLetter(pintStart + intLength) Then
+                ElseIf Not rtbEdit.IsLetter(pintStart + intLength) Then
                     'End of Word
                     blnEnd = True
                 End If
