@@ -581,7 +581,7 @@ Partial Public Class ParseForm
         'Determine if word is allowed (not in list of words to avoid)
         If blnTest Then
             For i As Integer = 0 To gstrToBeWords.Length - 1
-                If String.Compare(pstrWord.ToLower, gstrToBeWords(i), True) = 0 Then
+                If String.Compare(pstrWord.ToLower, gstrToBeWords(i).Trim, True) = 0 Then
                     blnTest = False
                     Exit For
                 End If
