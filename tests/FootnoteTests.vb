@@ -5,11 +5,7 @@ Public Class FootnoteTests
     Private Function OpenFootnotes(word As Microsoft.Office.Interop.Word.Application) As Form
         Dim library As New StoryPlannerLibrary()
         library.CreateFootnote(word)
-        Dim form As Form = OpenedForm(library, "mfrmFootnote")
-        ' Mono shows the handle a moment before it knows the handle's thread; until then Invoke
-        ' would run on the calling thread.
-        WaitFor(Function() form.InvokeRequired)
-        Return form
+        Return OpenedForm(library, "mfrmFootnote")
     End Function
 
     ''' <summary>

@@ -22,14 +22,15 @@ Public Module FormDriver
     End Function
 
     ''' <summary>
-    ''' Waits for the library to open a window (kept in one of its fields) and for its message
-    ''' loop: Mono shows a dialog before ShowDialog's loop runs, and a click before that is lost.
+    ''' Waits for the library to open a window (kept in one of its fields), for the window to know
+    ''' its thread and for its message loop: under Mono a dialog shows before either, and a click
+    ''' then runs on the wrong thread or is lost.
     ''' </summary>
     Public Function OpenedForm(owner As Object, fieldName As String) As Form
         Dim opened As Form = Nothing
         WaitFor(Function()
                     opened = TryCast(Field(owner, fieldName), Form)
-                    Return opened IsNot Nothing AndAlso opened.IsHandleCreated AndAlso opened.Visible
+                    Return opened IsNot Nothing AndAlso opened.IsHandleCreated AndAlso opened.Visible AndAlso opened.InvokeRequired
                 End Function)
         WaitFor(Function() opened.Invoke(New Func(Of Boolean)(Function() System.Windows.Forms.Application.MessageLoop)))
         Return opened

@@ -7,17 +7,7 @@ Public Class TextAnalysisTests
         word.Selection.End = word.ActiveDocument.Content.End - 1
         library = New StoryPlannerLibrary()
         library.ParseDoc(word)
-        Return Opened(library, "mfrmParse")
-    End Function
-
-    ''' <summary>
-    ''' OpenedForm, then also waits until the window knows its own thread: under Mono the handle can
-    ''' show before that, and Invoke would then run a click on the test's thread.
-    ''' </summary>
-    Private Shared Function Opened(owner As Object, fieldName As String) As Form
-        Dim form As Form = OpenedForm(owner, fieldName)
-        WaitFor(Function() form.InvokeRequired)
-        Return form
+        Return OpenedForm(library, "mfrmParse")
     End Function
 
     Private Shared Sub CloseParse(library As StoryPlannerLibrary, form As Form)
@@ -111,7 +101,7 @@ Public Class TextAnalysisTests
                                     button As String, edit As Action(Of Form))
         Dim form As Form = OpenParse(word, library)
         Click(form, "btnChange")
-        Dim defaults As Form = Opened(form, "frmBtnChange")
+        Dim defaults As Form = OpenedForm(form, "frmBtnChange")
         Click(defaults, button)
         OnUi(defaults, Sub() edit(defaults))
         Click(defaults, "btnDef")
