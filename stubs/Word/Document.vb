@@ -241,34 +241,22 @@ Namespace Microsoft.Office.Interop.Word
         ''' mark is a word of its own.
         ''' </summary>
         Friend Function WordSpans(start As Integer, [end] As Integer) As List(Of Integer())
-            Dim spans As New List(Of Integer())
-            Dim text As String
-            SyncLock Me
-                text = mText.ToString()
-            End SyncLock
-            Dim i As Integer = 0
-            Do While i < text.Length
-                Dim j As Integer = i + 1
-                If IsWordChar(text(i)) Then
-                    Do While j < text.Length AndAlso (IsWordChar(text(j)) OrElse
-                        ((text(j) = "'"c OrElse text(j) = ChrW(8217)) AndAlso j + 1 < text.Length AndAlso IsWordChar(text(j + 1))))
-                        j += 1
-                    Loop
-                End If
-                If text(i) <> ControlChars.Cr Then
-                    Do While j < text.Length AndAlso (text(j) = " "c OrElse text(j) = ControlChars.Tab OrElse text(j) = ChrW(160))
-                        j += 1
-                    Loop
-                End If
-                If j > start AndAlso (i < [end] OrElse (i = start AndAlso start = [end])) Then spans.Add({i, j})
-                If i >= [end] AndAlso i >= start Then Exit Do
-                i = j
-            Loop
-            Return spans
-        End Function
-
-        Private Shared Function IsWordChar(c As Char) As Boolean
-            Return Char.IsLetterOrDigit(c)
+            Return Spans(start, [end],
+                Function(text, i)
+                    Dim j As Integer = i + 1
+                    If Char.IsLetterOrDigit(text(i)) Then
+                        Do While j < text.Length AndAlso (Char.IsLetterOrDigit(text(j)) OrElse
+                            ((text(j) = "'"c OrElse text(j) = ChrW(8217)) AndAlso j + 1 < text.Length AndAlso Char.IsLetterOrDigit(text(j + 1))))
+                            j += 1
+                        Loop
+                    End If
+                    If text(i) <> ControlChars.Cr Then
+                        Do While j < text.Length AndAlso (text(j) = " "c OrElse text(j) = ControlChars.Tab OrElse text(j) = ChrW(160))
+                            j += 1
+                        Loop
+                    End If
+                    Return j
+                End Function)
         End Function
 
         ''' <summary>
@@ -277,34 +265,43 @@ Namespace Microsoft.Office.Interop.Word
         ''' right after a sentence belongs to it.
         ''' </summary>
         Friend Function SentenceSpans(start As Integer, [end] As Integer) As List(Of Integer())
-            Dim spans As New List(Of Integer())
+            Return Spans(start, [end],
+                Function(text, i)
+                    Dim j As Integer = i
+                    Do While j < text.Length
+                        Dim c As Char = text(j)
+                        j += 1
+                        If c = ControlChars.Cr Then Exit Do
+                        If c = "."c OrElse c = "!"c OrElse c = "?"c Then
+                            Do While j < text.Length AndAlso (".!?""')]" & ChrW(8221) & ChrW(8217)).IndexOf(text(j)) >= 0
+                                j += 1
+                            Loop
+                            Do While j < text.Length AndAlso text(j) = " "c
+                                j += 1
+                            Loop
+                            If j < text.Length AndAlso text(j) = ControlChars.Cr Then j += 1
+                            Exit Do
+                        End If
+                    Loop
+                    Return j
+                End Function)
+        End Function
+
+        ''' <summary>Cuts the text into pieces, each ending where pieceEnd says, and keeps those the span touches.</summary>
+        Private Function Spans(start As Integer, [end] As Integer, pieceEnd As Func(Of String, Integer, Integer)) As List(Of Integer())
+            Dim found As New List(Of Integer())
             Dim text As String
             SyncLock Me
                 text = mText.ToString()
             End SyncLock
             Dim i As Integer = 0
             Do While i < text.Length
-                Dim j As Integer = i
-                Do While j < text.Length
-                    Dim c As Char = text(j)
-                    j += 1
-                    If c = ControlChars.Cr Then Exit Do
-                    If c = "."c OrElse c = "!"c OrElse c = "?"c Then
-                        Do While j < text.Length AndAlso (".!?""')]" & ChrW(8221) & ChrW(8217)).IndexOf(text(j)) >= 0
-                            j += 1
-                        Loop
-                        Do While j < text.Length AndAlso text(j) = " "c
-                            j += 1
-                        Loop
-                        If j < text.Length AndAlso text(j) = ControlChars.Cr Then j += 1
-                        Exit Do
-                    End If
-                Loop
-                If j > start AndAlso (i < [end] OrElse (i = start AndAlso start = [end])) Then spans.Add({i, j})
+                Dim j As Integer = pieceEnd(text, i)
+                If j > start AndAlso (i < [end] OrElse (i = start AndAlso start = [end])) Then found.Add({i, j})
                 If i >= [end] AndAlso i >= start Then Exit Do
                 i = j
             Loop
-            Return spans
+            Return found
         End Function
 #End Region
 
