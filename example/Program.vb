@@ -93,8 +93,7 @@ Module Program
         For Each kind As Notes In {doc.Footnotes, doc.Endnotes}
             Dim number As Integer = kind.StartingNumber
             For Each note As Note In kind
-                Dim label As String = If(kind Is doc.Footnotes, "footnote ", "endnote ") &
-                    If(kind.NumberStyle = WdNoteNumberStyle.wdNoteNumberStyleArabic, number.ToString(), Roman(number))
+                Dim label As String = If(kind Is doc.Footnotes, "footnote ", "endnote ") & number.ToString()
                 marks(note.Reference.Start) = label
                 notes.Add(label & ": " & note.Text)
                 number += 1
@@ -140,16 +139,5 @@ Module Program
         Next
         Return "#" & colour.ToArgb().ToString("X8").Substring(2)
     End Function
-
-    Private Function Roman(number As Integer) As String
-        Dim values As Integer() = {10, 9, 5, 4, 1}
-        Dim letters As String() = {"x", "ix", "v", "iv", "i"}
-        Dim result As String = ""
-        For i As Integer = 0 To values.Length - 1
-            Do While number >= values(i)
-                result &= letters(i) : number -= values(i)
-            Loop
-        Next
-        Return result
-    End Function
 End Module
+

@@ -3,7 +3,7 @@
 ' shape SynonymForm's parser reads (GetSynonymPage, ExtractOtherRelated, HighestGrouping), built
 ' from its own word list file (words.txt beside the exe; its header says how it is written).
 '
-' Usage: Thesaurus.exe PORT [WORDFILE]   (under Mono: mono Thesaurus.exe 5077)
+' Usage: Thesaurus.exe PORT   (under Mono: mono Thesaurus.exe 5077)
 ' Listens on http://127.0.0.1:PORT/ and answers
 '   /browse/WORD        the word's first page
 '   /browse/WORD/N/     the word's page N (also without the trailing slash)
@@ -33,53 +33,19 @@ Module Program
         Public Pages As New List(Of List(Of WordGroup))
     End Class
 
-    Function Main(args As String()) As Integer
-        Dim port As Integer
-        If args.Length < 1 OrElse Not Integer.TryParse(args(0), port) OrElse port < 1 OrElse port > 65535 Then
-            Console.Error.WriteLine("usage: Thesaurus.exe PORT [WORDFILE]")
-            Return 2
-        End If
-        Dim wordFile As String
-        If args.Length >= 2 Then
-            wordFile = args(1)
-        Else
-            wordFile = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "words.txt")
-        End If
-
-        Dim words As Dictionary(Of String, WordEntry)
-        Try
-            words = LoadWords(wordFile)
-        Catch ex As Exception
-            Console.Error.WriteLine("cannot read the word list " & wordFile & ": " & ex.Message)
-            Return 1
-        End Try
-
+    Sub Main(args As String())
+        Dim wordFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "words.txt")
+        Dim words As Dictionary(Of String, WordEntry) = LoadWords(wordFile)
         Dim listener As New HttpListener()
-        Dim prefix As String = "http://127.0.0.1:" & port.ToString() & "/"
+        Dim prefix As String = "http://127.0.0.1:" & args(0) & "/"
         listener.Prefixes.Add(prefix)
-        Try
-            listener.Start()
-        Catch ex As Exception
-            Console.Error.WriteLine("cannot listen on " & prefix & ": " & ex.Message)
-            Return 1
-        End Try
+        listener.Start()
         Console.WriteLine("thesaurus stand-in listening on " & prefix & " (" & words.Count.ToString() & " words from " & wordFile & ")")
-        Console.Out.Flush()
 
         While True
-            Dim context As HttpListenerContext = listener.GetContext()
-            Try
-                Answer(context, words)
-            Catch ex As Exception
-                Console.Error.WriteLine("error answering " & context.Request.RawUrl & ": " & ex.Message)
-                Try
-                    context.Response.Abort()
-                Catch
-                End Try
-            End Try
+            Answer(listener.GetContext(), words)
         End While
-        Return 0
-    End Function
+    End Sub
 
     ''' <summary>Serves one request: a word's page, or 404.</summary>
     Sub Answer(context As HttpListenerContext, words As Dictionary(Of String, WordEntry))
@@ -111,7 +77,6 @@ Module Program
         response.OutputStream.Write(bytes, 0, bytes.Length)
         response.OutputStream.Close()
         Console.WriteLine(request.HttpMethod & " " & request.RawUrl & " " & status.ToString())
-        Console.Out.Flush()
     End Sub
 
     ''' <summary>Builds page pageNumber (from 1) of a word.</summary>
@@ -180,9 +145,7 @@ Module Program
     Function LoadWords(fileName As String) As Dictionary(Of String, WordEntry)
         Dim words As New Dictionary(Of String, WordEntry)
         Dim entry As WordEntry = Nothing
-        Dim lineNumber As Integer = 0
         For Each rawLine As String In File.ReadAllLines(fileName, Encoding.UTF8)
-            lineNumber += 1
             Dim line As String = rawLine.Trim()
             If line = "" OrElse line.StartsWith("#") Then Continue For
             Dim keyword As String = line
@@ -195,15 +158,12 @@ Module Program
             keyword = keyword.ToLowerInvariant()
 
             If keyword = "word" Then
-                If rest = "" Then Throw New FormatException("line " & lineNumber.ToString() & ": word without a name")
                 entry = New WordEntry()
                 entry.Word = rest.ToLowerInvariant()
                 entry.Pages.Add(New List(Of WordGroup))
                 words(entry.Word) = entry
                 Continue For
             End If
-            If entry Is Nothing Then Throw New FormatException("line " & lineNumber.ToString() & ": " & keyword & " before the first word")
-
             Select Case keyword
                 Case "related"
                     entry.Related.AddRange(SplitWords(rest))
@@ -213,15 +173,12 @@ Module Program
                     entry.Antonyms.AddRange(SplitWords(rest))
                 Case "group"
                     Dim colon As Integer = rest.IndexOf(":"c)
-                    If colon <= 0 Then Throw New FormatException("line " & lineNumber.ToString() & ": group needs TITLE: words")
                     Dim group As New WordGroup()
                     group.Title = rest.Substring(0, colon).Trim()
                     group.Words.AddRange(SplitWords(rest.Substring(colon + 1)))
                     entry.Pages(entry.Pages.Count - 1).Add(group)
                 Case "page"
                     entry.Pages.Add(New List(Of WordGroup))
-                Case Else
-                    Throw New FormatException("line " & lineNumber.ToString() & ": unknown keyword " & keyword)
             End Select
         Next
         Return words

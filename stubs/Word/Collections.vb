@@ -26,10 +26,9 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        ''' <summary>A new empty paragraph in front of the given range (else at the end of this one).</summary>
-        Public Function Add(Optional Range As Object = Nothing) As Paragraph
-            Dim position As Integer = If(Range Is Nothing, mRange.End, DirectCast(Range, Range).Start)
-            position = mRange.Doc.Insert(position, vbCr)
+        ''' <summary>A new empty paragraph in front of the given range.</summary>
+        Public Function Add(Range As Range) As Paragraph
+            Dim position As Integer = mRange.Doc.Insert(Range.Start, vbCr)
             Return New Paragraph(mRange.Doc, position)
         End Function
 
@@ -53,13 +52,13 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        ''' <summary>The paragraph's style; set it with a style name or a Style.</summary>
+        ''' <summary>The paragraph's style; set it with a style name.</summary>
         Public Property Style As Object
             Get
                 Return New Style(mMark.Doc.GetStyle(mMark.Start))
             End Get
             Set(value As Object)
-                mMark.Doc.SetStyle(mMark.Start, If(TypeOf value Is Style, DirectCast(value, Style).NameLocal, CStr(value)))
+                mMark.Doc.SetStyle(mMark.Start, CStr(value))
             End Set
         End Property
     End Class
@@ -117,7 +116,6 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Enum WdNoteNumberStyle
         wdNoteNumberStyleArabic = 0
-        wdNoteNumberStyleLowercaseRoman = 2
     End Enum
 
     ''' <summary>A document's footnotes or endnotes, numbered in the order of their marks.</summary>
@@ -126,9 +124,8 @@ Namespace Microsoft.Office.Interop.Word
         Private ReadOnly mDoc As Document
         Private ReadOnly mList As New List(Of Note)
 
-        Friend Sub New(doc As Document, style As WdNoteNumberStyle)
+        Friend Sub New(doc As Document)
             mDoc = doc
-            NumberStyle = style
         End Sub
 
         Public Property NumberStyle As WdNoteNumberStyle

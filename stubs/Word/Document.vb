@@ -26,8 +26,8 @@ Namespace Microsoft.Office.Interop.Word
         Private mSelection As Selection
 
         Friend Sub New()
-            mFootnotes = New Notes(Me, WdNoteNumberStyle.wdNoteNumberStyleArabic)
-            mEndnotes = New Notes(Me, WdNoteNumberStyle.wdNoteNumberStyleLowercaseRoman)
+            mFootnotes = New Notes(Me)
+            mEndnotes = New Notes(Me)
             mSelection = New Selection(Me)
         End Sub
 
@@ -159,14 +159,14 @@ Namespace Microsoft.Office.Interop.Word
 
         ''' <summary>Font colour of a span: the one colour all its characters share, else wdUndefined.</summary>
         Friend Function GetColor(start As Integer, [end] As Integer) As Integer
-            Return CInt(Shared_(start, [end], Function(f) f.Color))
+            Return SharedValue(start, [end], Function(f) f.Color)
         End Function
 
         Friend Function GetSuperscript(start As Integer, [end] As Integer) As Integer
-            Return CInt(Shared_(start, [end], Function(f) If(f.Superscript, -1, 0)))
+            Return SharedValue(start, [end], Function(f) If(f.Superscript, -1, 0))
         End Function
 
-        Private Function Shared_(start As Integer, [end] As Integer, value As Func(Of CharFormat, Integer)) As Integer
+        Private Function SharedValue(start As Integer, [end] As Integer, value As Func(Of CharFormat, Integer)) As Integer
             SyncLock Me
                 start = Math.Min(Clamp(start), mText.Length - 1) : [end] = Math.Max(start + 1, Clamp([end]))
                 Dim first As Integer = value(mFormat(start))

@@ -180,11 +180,10 @@ Namespace Microsoft.Office.Interop.Word
         ''' Looks for the text, ignoring case, in the selection (from a collapsed selection, on to
         ''' the end of the document, or back to its start); a match selects it.
         ''' </summary>
-        Public Function Execute(Optional FindText As Object = Nothing, Optional MatchCase As Object = Nothing,
-                                Optional MatchWholeWord As Object = Nothing, Optional Forward As Object = Nothing) As Boolean
+        Public Function Execute(Optional FindText As Object = Nothing, Optional MatchWholeWord As Object = Nothing,
+                                Optional Forward As Object = Nothing) As Boolean
             Dim what As String = CStr(FindText)
             Dim forwards As Boolean = Forward Is Nothing OrElse CBool(Forward)
-            Dim ignoreCase As StringComparison = If(MatchCase IsNot Nothing AndAlso CBool(MatchCase), StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
             Dim doc As Document = mSelection.Doc
             Dim first As Integer = mSelection.Start
             Dim last As Integer = mSelection.End
@@ -196,7 +195,7 @@ Namespace Microsoft.Office.Interop.Word
             Dim found As Integer = -1
             Dim at As Integer = first
             Do
-                at = text.IndexOf(what, at, ignoreCase)
+                at = text.IndexOf(what, at, StringComparison.OrdinalIgnoreCase)
                 If at < 0 OrElse at + what.Length > last Then Exit Do
                 If MatchWholeWord Is Nothing OrElse Not CBool(MatchWholeWord) OrElse
                     ((at = 0 OrElse Not Char.IsLetterOrDigit(text(at - 1))) AndAlso
@@ -233,10 +232,9 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        ''' <summary>Puts a horizontal line at the start of the given range (else of this one).</summary>
-        Public Sub AddHorizontalLineStandard(Optional Range As Object = Nothing)
-            Dim target As Range = If(Range Is Nothing, mRange, DirectCast(Range, Range))
-            target.Doc.Insert(target.Start, Document.LineChar)
+        ''' <summary>Puts a horizontal line at the start of the given range.</summary>
+        Public Sub AddHorizontalLineStandard(Range As Range)
+            Range.Doc.Insert(Range.Start, Document.LineChar)
         End Sub
     End Class
 
