@@ -4,6 +4,9 @@ Public Class FootnoteTests
 
     Private Function OpenFootnotes(word As Microsoft.Office.Interop.Word.Application) As Form
         Dim library As New StoryPlannerLibrary()
+        ' CreateFootnote aborts a window thread still ending, and that thread's catch then waits on
+        ' a message box; a user never reopens the window that fast.
+        If gthdFootnote IsNot Nothing Then WaitFor(Function() Not gthdFootnote.IsAlive)
         library.CreateFootnote(word)
         Return OpenedForm(library, "mfrmFootnote")
     End Function
@@ -58,10 +61,13 @@ Public Class FootnoteTests
     ''' number, then closes the window.
     ''' </summary>
     Private Sub AssertDocument(form As Form, doc As Document, text As String, nextNumber As String, ParamArray raised As Integer())
-        Assert.Equal(text, doc.Content.Text)
-        Assert.Equal(raised, Enumerable.Range(0, text.Length).Where(Function(i) doc.Range(i, i + 1).Font.Superscript <> 0))
-        Assert.Equal(nextNumber, Control(form, "tbINnbr").Text)
-        OnUi(form, Sub() form.Close())
+        Try
+            Assert.Equal(text, doc.Content.Text)
+            Assert.Equal(raised, Enumerable.Range(0, text.Length).Where(Function(i) doc.Range(i, i + 1).Font.Superscript <> 0))
+            Assert.Equal(nextNumber, Control(form, "tbINnbr").Text)
+        Finally
+            OnUi(form, Sub() form.Close())
+        End Try
     End Sub
 
     <Fact>
