@@ -316,8 +316,8 @@ Public Class ChangeDefaults
 
         ' make sure an active button is defined
         If mbtnButton IsNot Nothing Then
-            ' make sure user selected a color and the color is different from the existing one
-            If dlgColor.ShowDialog() = Windows.Forms.DialogResult.OK And Not dlgColor.Color.Equals(mbtnButton.BackColor) Then
+            ' make sure user selected a color and the color is different from the working one
+            If dlgColor.ShowDialog() = Windows.Forms.DialogResult.OK And Not dlgColor.Color.Equals(btnActive.BackColor) Then
                 ' define new color
                 btnActive.BackColor = dlgColor.Color
             End If

@@ -133,6 +133,8 @@ Public Class FootNoteForm
 
     Private Sub btnINinsert_Click(sender As Object, e As EventArgs) Handles btnINinsert.Click
 
+        ' No note is inserted while notes from a file are being inserted.
+        If Not mthdInsertFromFile Is Nothing AndAlso mthdInsertFromFile.IsAlive Then Exit Sub
         ' NOTE: nestep 1 added this stub as a path to an empty dummy last paragraph.
         ' This will cause insert to work in the usual dummy para behaviour that deletes any empty Para just past the end of the new record insert.
         ' This temp load stub method is used while empty paragraph aren;t tolral;ed at the end of documents.
@@ -195,8 +197,8 @@ Public Class FootNoteForm
         rtbEdit.SetCursorInParagraph(pagrFootNote.Range.End - 1)
 
         ' Increment the note indicator number and store it.
-        If IsNumeric(pstrNoteIndicator) Then
-            Dim num As Integer = System.Convert.ToInt32(pstrNoteIndicator)
+        Dim num As Integer
+        If Integer.TryParse(pstrNoteIndicator, num) Then
             num += 1
             ' Sent to the UI thread, since InsertEbookNotes runs on the InsertFromFile thread.
             Me.Invoke(New MethodInvoker(Sub() tbINnbr.Text = num.ToString()))
@@ -229,19 +231,21 @@ Public Class FootNoteForm
 
         If openfd.ShowDialog() = DialogResult.OK Then
             mstrnotesfilepath = openfd.FileName
-            tbNFFFilePath.Text = mstrnotesfilepath
         End If
+        tbNFFFilePath.Text = mstrnotesfilepath
+        openfd.Dispose()
 
     End Sub
 
     ''' <summary>
-    ''' Every click starts a new thread. The thread is a foreground thread, so closing the form does
-    ''' not end it. Only mblnExitNow stops it, and only during file reading.
+    ''' A click starts a new thread unless one is still running. The thread is a foreground thread,
+    ''' so closing the form does not end it. Only mblnExitNow stops it, during file reading.
     ''' </summary>
     Private Sub btnnffinsert_click(sender As Object, e As EventArgs) Handles btnNFFInsert.Click
 
         ' Start a new thread on this method if not already running
         ' Thread will post messages to FormStatus and will close it on completion
+        If Not mthdInsertFromFile Is Nothing AndAlso mthdInsertFromFile.IsAlive Then Exit Sub
         rtbEdit.InitSelectionToAll()
         pbarFootnote.BarVisible(False)
 
@@ -302,8 +306,12 @@ Public Class FootNoteForm
             pfntDetail.strFootnotePhrase = word.Key
             pfntDetail.strFootnoteText = word.Value
             ' footnoteDetail is a structure, so Add stores a copy and pfntDetail can be reused on
-            ' the next pass.
-            psdFootnoteDetail.Add(pintEndIndex, pfntDetail)
+            ' the next pass. A phrase not found is reported and left out.
+            If pintstartindex < 0 Then
+                MsgBox("Phrase '" & word.Key & "' does not exist in document.")
+            Else
+                psdFootnoteDetail.Add(pintEndIndex, pfntDetail)
+            End If
 
             ' Update counter and progress bar
             ProgressUpdate(pintCounter.ToString, 100 * pintCounter / pdicNotes.Count)
@@ -516,6 +524,8 @@ Public Class FootNoteForm
             MsgBox("Error reading the FOOTNOTES file: " & ex.Message)
         End Try
 
+        ' Exit was clicked while the file was read: nothing is inserted.
+        If mblnExitNow Then Exit Sub
 
         ' Create an empty paragraph at the end of the document if it ends with a paragraph with empty last draph style
 

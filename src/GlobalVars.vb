@@ -190,12 +190,13 @@ Friend Module GlobalVars
     ''' section goes into gstrCustomerCode.
     ''' </summary>
     Public Sub gReadQuestionFile()
+        Dim srInptFile As IO.StreamReader = Nothing
         Try
             ' gGetApplDataFolder may create the folder and button.spd as a side effect. Its result
             ' ends in "\", so the name can be appended directly.
             Dim strSPTFile As String = gGetApplDataFolder() & "helpQuestions.txt"
             If IO.File.Exists(strSPTFile) Then
-                Dim srInptFile As New IO.StreamReader(strSPTFile)
+                srInptFile = New IO.StreamReader(strSPTFile)
                 gGetQuests(srInptFile, gstrCustomerCode)
                 gGetQuests(srInptFile, gstrStoryAndPlotQuests)
                 gGetQuests(srInptFile, gstrPassionQuests)
@@ -216,6 +217,7 @@ Friend Module GlobalVars
                 MessageBox.Show("Couldn't find Questions File.")
             End If
         Catch ex As Exception
+            If Not srInptFile Is Nothing Then srInptFile.Close()
             Dim strMsg As String = ex.Message
             ' Only the marker-missing error gets the delete-the-folder advice. Any other error
             ' shows its raw message.
@@ -504,7 +506,7 @@ Friend Module GlobalVars
                     Try
                         strTotPlots = srReadPlots.ReadToEnd
                         srReadPlots.Close()
-                        strTotPlots.Trim()
+                        strTotPlots = strTotPlots.Trim()
                         ' An empty file makes Substring throw, and the Catch turns that into the
                         ' error message.
                         If strTotPlots.Substring(0, 1) <> "#" Then
@@ -519,6 +521,8 @@ Friend Module GlobalVars
                         ' "#H1#b1#H2#b2" splits into "", "H1", "b1", "H2", "b2". A "#" inside
                         ' section text would shift this pairing.
                         Dim tstrResults() As String = strTotPlots.Split(CType("#", Char))
+                        ' A last header with no "#" after it gets an empty body.
+                        If tstrResults.Length Mod 2 = 0 Then tstrResults = (strTotPlots & "#").Split(CType("#", Char))
                         Dim lpl As Plot = New Plot
                         Dim strCurPlot As String = ""
                         Dim strPrevPlot As String = ""
@@ -553,6 +557,7 @@ Friend Module GlobalVars
                             End If
                             If strError <> "" Then Exit For
                         Next
+                        If Not strCurPlot = "" Then strPrevPlot = strCurPlot
                         gPlots.Add(strPrevPlot, lpl)
                     End If
                 Else

@@ -531,18 +531,17 @@ Partial Public Class ParseForm
                         Dim blnChanged As Boolean
                         intNdx = intCounter + 1
                         blnChanged = False
-                        ' The array's last element is never compared as a later word, because the
-                        ' guard here and the exit below both stop at Length - 1.
-                        If intNdx < coTRAS.Length - 1 Then
+                        ' Every later word up to the array's last element is compared.
+                        If intNdx < coTRAS.Length Then
                             While coTRAS(intNdx).Start - wrdCheck.Start < intRepetitionLength
-                                ' Texts are compared case-insensitively but untrimmed, so ranges
-                                ' that differ only in trailing spaces do not match.
-                                If wrdCheck.Text.ToLower() = coTRAS(intNdx).Text.ToLower() Then
+                                ' Texts are compared case-insensitively and trimmed, so ranges
+                                ' that differ only in trailing spaces match.
+                                If wrdCheck.Text.Trim.ToLower() = coTRAS(intNdx).Text.Trim.ToLower() Then
                                     blnChanged = True
                                     rtbEdit.SetRangeColorByRange(coTRAS(intNdx), btnRepetition.BackColor)
                                 End If
                                 intNdx += 1
-                                If intNdx >= coTRAS.Length - 1 Then
+                                If intNdx >= coTRAS.Length Then
                                     Exit While
                                 End If
                             End While
@@ -607,7 +606,7 @@ Partial Public Class ParseForm
             intEnd = pintSelectionLength
         Else
             intEnd = pintStart + pintRepLength
-            rtbEdit.GetWord(intEnd, pintSelectionLength - intEnd, intLoop, strRepeated)
+            rtbEdit.GetWord(intEnd, (pintSelectionLength), intLoop, strRepeated)
             intEnd = Math.Min(intLoop + 1, pintSelectionLength)
         End If
         Return intEnd
@@ -761,7 +760,8 @@ Partial Public Class ParseForm
                     End If
                     intProgress = Convert.ToInt32(intCounter / coTR.Length * 98 + 1)
                     pbarParse.BarValue(intProgress)
-                    Me.Show()
+                    ' This runs on the worker thread, so Show is sent to the form's own thread.
+                    Me.Invoke(New MethodInvoker(AddressOf Me.Show))
 
                 Next
             End If

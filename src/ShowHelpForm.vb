@@ -1,5 +1,6 @@
 ''' <summary>
-''' This form will display a text box on it. The textbox will be read only.
+''' This form will display a text box on it. The textbox will be read only unless the
+''' constructor allows modifying it, which also shows the Save button.
 ''' From the constructor, the calling function can set the title of the form
 ''' and the entire body of text to be shown in the text box.
 ''' </summary>
@@ -9,6 +10,7 @@ Partial Public Class ShowHelp
     Private mstrText As String
     Private mstrName As String
     Private mstrTextEntered As String
+    Private mblnAllowModify As Boolean
     Public Delegate Sub HideMeCallback()
     Public Sub New(ByVal pblnAllowModify As Boolean, ByVal pstrName As String, ByVal pstrText As String)
         ' This call is required by the Windows Form Designer.
@@ -21,7 +23,9 @@ Partial Public Class ShowHelp
         'set the title of the form
         mstrName = pstrName
 
-        'set dialog to readonly
+        mblnAllowModify = pblnAllowModify
+
+        'set dialog to readonly unless modifying is allowed
         initializeThisForm()
     End Sub
 
@@ -33,10 +37,10 @@ Partial Public Class ShowHelp
 
     'initialize the form
     Protected Sub initializeThisForm()
-        ' The form always opens read-only with Save hidden, so textEntered returns the text passed
-        ' in unless btnSave is clicked.
-        Me.tbShowHelp.ReadOnly = True
-        Me.btnSave.Visible = False
+        ' Unless modifying is allowed, the form opens read-only with Save hidden. textEntered
+        ' returns the text passed in unless btnSave is clicked.
+        Me.tbShowHelp.ReadOnly = Not mblnAllowModify
+        Me.btnSave.Visible = mblnAllowModify
         mstrTextEntered = mstrText
         Me.tbShowHelp.Text = mstrText
         ' Places the caret at the start so the text does not appear selected.

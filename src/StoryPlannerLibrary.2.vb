@@ -375,8 +375,9 @@ Partial Public Class StoryPlannerLibrary
             mfrmEmotion.Dispose()
             mfrmEmotion = Nothing
         Catch ex As Exception
-            ' Any failure, including the abort from DisplayEmotion, leaves the field empty. No
-            ' message is shown from this thread.
+            ' Any failure, including the abort from DisplayEmotion, disposes the form and leaves
+            ' the field empty. No message is shown from this thread.
+            If Not mfrmEmotion Is Nothing Then mfrmEmotion.Dispose()
             mfrmEmotion = Nothing
         End Try
 

@@ -138,8 +138,9 @@ Partial Public Class StoryPlannerLibrary
             mfrmBodyLanguage.Dispose()
             mfrmBodyLanguage = Nothing
         Catch ex As Exception
-            ' The field is cleared on every way out, so DisplayBodyLanguage never calls HideMe on
-            ' a form from an ended thread.
+            ' The form is disposed and the field cleared on every way out, so DisplayBodyLanguage
+            ' never calls HideMe on a form from an ended thread.
+            If Not mfrmBodyLanguage Is Nothing Then mfrmBodyLanguage.Dispose()
             mfrmBodyLanguage = Nothing
         End Try
     End Sub

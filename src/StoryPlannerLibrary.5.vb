@@ -64,7 +64,8 @@ Partial Public Class StoryPlannerLibrary
                 End If
                 If gthdMentalDisorders.IsAlive Then
                     ' Abort raises a ThreadAbortException inside showMentalDisorders. Its catch
-                    ' clears the form field, so the next window starts from Nothing.
+                    ' disposes the form and clears the field, so the next window starts from
+                    ' Nothing.
                     gthdMentalDisorders.Abort()
                 End If
                 While gthdMentalDisorders.IsAlive
@@ -98,6 +99,7 @@ Partial Public Class StoryPlannerLibrary
             mfrmMentalDisorder.Dispose()
             mfrmMentalDisorder = Nothing
         Catch ex As Exception
+            If Not mfrmMentalDisorder Is Nothing Then mfrmMentalDisorder.Dispose()
             mfrmMentalDisorder = Nothing
         End Try
     End Sub
@@ -180,6 +182,7 @@ Partial Public Class StoryPlannerLibrary
             mfrmCharacter.Dispose()
             mfrmCharacter = Nothing
         Catch ex As Exception
+            If Not mfrmCharacter Is Nothing Then mfrmCharacter.Dispose()
             mfrmCharacter = Nothing
         End Try
     End Sub
@@ -257,6 +260,7 @@ Partial Public Class StoryPlannerLibrary
             mfrmDE.Dispose()
             mfrmDE = Nothing
         Catch ex As Exception
+            If Not mfrmDE Is Nothing Then mfrmDE.Dispose()
             mfrmDE = Nothing
         End Try
     End Sub
@@ -490,7 +494,7 @@ Partial Public Class StoryPlannerLibrary
                 End If
             Next
         Catch ex As Exception
-            'ignore copy errors
+            MessageBox.Show("Problem copying the Story Planner Tools files to " & pstrTgtDir & ": " & ex.Message)
         End Try
     End Sub
     Public Function AppDataPath() As String

@@ -184,10 +184,12 @@ Partial Public Class StoryPlannerLibrary
 
             If gthdParse Is Nothing Then
                 gthdParse = New Thread(AddressOf DoParse)
+                gthdParse.SetApartmentState(ApartmentState.STA)
                 gthdParse.Start()
                 mobjThread.trackThreads(gthdParse)
             ElseIf mfrmParse Is Nothing Then
                 gthdParse = New Thread(AddressOf DoParse)
+                gthdParse.SetApartmentState(ApartmentState.STA)
                 gthdParse.Start()
                 mobjThread.trackThreads(gthdParse)
             Else
@@ -206,7 +208,8 @@ Partial Public Class StoryPlannerLibrary
     Private Sub DoParse()
         Try
             mfrmParse = New ParseForm(mobjApplication)
-        Catch
+        Catch exp As Exception
+            MsgBox("Problem displaying Parse Form: " & exp.Message() & vbNewLine & exp.StackTrace)
             mfrmParse = Nothing
         End Try
         If Not mfrmParse Is Nothing Then
@@ -265,7 +268,8 @@ Partial Public Class StoryPlannerLibrary
     Private Sub DoFootnote()
         Try
             mfrmFootnote = New FootNoteForm(mobjApplication)
-        Catch
+        Catch exp As Exception
+            MsgBox("Problem displaying Footnote Form: " & exp.Message() & vbNewLine & exp.StackTrace)
             mfrmFootnote = Nothing
         End Try
         If Not mfrmFootnote Is Nothing Then
@@ -315,8 +319,9 @@ Partial Public Class StoryPlannerLibrary
         Try
             mfrmSynonym = New SynonymForm
             mfrmSynonym.ShowDialog()
+            mfrmSynonym = Nothing
         Catch
-            mfrmSynonym.Close()
+            If Not mfrmSynonym Is Nothing Then mfrmSynonym.Close()
             mfrmSynonym = Nothing
         End Try
     End Sub
@@ -342,6 +347,7 @@ Partial Public Class StoryPlannerLibrary
                 mobjThread.trackThreads(gthdPlot)
             ElseIf mfrmPlot Is Nothing Then
                 gthdPlot = New Thread(AddressOf showPlotForm)
+                gthdPlot.SetApartmentState(ApartmentState.STA)
                 gthdPlot.Start()
                 mobjThread.trackThreads(gthdPlot)
             Else
@@ -365,7 +371,7 @@ Partial Public Class StoryPlannerLibrary
             mfrmPlot.ShowDialog()
             mfrmPlot = Nothing
         Catch
-            mfrmPlot.Close()
+            If Not mfrmPlot Is Nothing Then mfrmPlot.Close()
             mfrmPlot = Nothing
         End Try
 

@@ -82,6 +82,7 @@ Public Class SynonymForm
                 Else
                     strSynError = "Internet connection may be down" & vbCrLf & ex.Message
                 End If
+                pbGetSynsAndAnts.Visible = False
             End Try
             lblError.ForeColor = Color.Red
             ' On success strSynError is still empty, so this clears the status text.
@@ -392,11 +393,13 @@ Public Class SynonymForm
             mstrWord = temp
             If mstrWord <> "" Then
                 SetTbWord()
-                ShowSynonymsAndAntonyms()
+                ' Queued, so the lookup runs once this handler has returned and the cancelled
+                ' navigation no longer keeps the control busy.
+                BeginInvoke(New delShowSynonymsAndAntonyms(AddressOf ShowSynonymsAndAntonyms))
             End If
 
             ' Cancelled so the live site never loads in the control; the word is looked up and
-            ' rebuilt here instead. Paths without "browse" navigate normally.
+            ' rebuilt instead. Paths without "browse" navigate normally.
             e.Cancel = True
         End If
     End Sub

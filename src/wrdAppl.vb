@@ -78,10 +78,12 @@ Partial Public Class wrdAppl
     Public Sub InitSelection()
         Me.intOriginalSelectionStart = laoDoc.Selection.Start
         Me.intOriginalSelectionEnd = laoDoc.Selection.End
-        ' An empty selection leaves strOriginalText as it was, which is Nothing on first use, so
-        ' the text-offset methods then throw.
+        ' An empty selection empties strOriginalText, so no text-offset method reads the text of
+        ' an earlier selection.
         If Me.intOriginalSelectionStart <> Me.intOriginalSelectionEnd Then
             Me.strOriginalText = laoDoc.Selection.Text
+        Else
+            Me.strOriginalText = ""
         End If
     End Sub
 
@@ -121,11 +123,12 @@ Partial Public Class wrdAppl
 
     Public Function Find(ByVal strToFind As String, ByVal pintStart As Integer, ByVal pintEnd As Integer) As Integer
         Dim intLoc As Integer
+        Find = -1
         Try ' try and find the string in the passed parameters...
 
             ' This is a case-insensitive match inside the cached text, giving an offset into it,
-            ' or pintEnd when absent. When Substring throws, the message box is shown and 0 is
-            ' returned, since Find is never set.
+            ' or pintEnd when absent. When Substring throws, the message box is shown and -1 is
+            ' returned.
             intLoc = Me.strOriginalText.Substring(pintStart, pintEnd - pintStart). _
                     ToLower.IndexOf(strToFind.ToLower)
             If intLoc < 0 Then
@@ -193,9 +196,9 @@ Partial Public Class wrdAppl
         Try
 
             pintEnded = pintStart
-            ' pintEnd is clamped to the last index of the cached text and, being ByRef, is passed
+            ' pintEnd is clamped to the length of the cached text and, being ByRef, is passed
             ' back. pintStart is also advanced past non-letters for the caller.
-            If pintEnd > Me.strOriginalText.Length - 1 Then pintEnd = Me.strOriginalText.Length - 1
+            If pintEnd > Me.strOriginalText.Length Then pintEnd = Me.strOriginalText.Length
 
             If pintStart < pintEnd - 1 Then
                 Do While Not Char.IsLetter(Convert.ToChar(Me.strOriginalText.Substring(pintStart, 1)))
@@ -329,10 +332,12 @@ Partial Public Class wrdAppl
         Public Sub InitSelection()
             Me.intOriginalSelectionStart = laoDoc.Selection.Start
             Me.intOriginalSelectionEnd = laoDoc.Selection.End
-            ' An empty selection leaves strOriginalText as it was, which is Nothing on first use,
-            ' so the text-offset methods then throw.
+            ' An empty selection empties strOriginalText, so no text-offset method reads the text
+            ' of an earlier selection.
             If Me.intOriginalSelectionStart <> Me.intOriginalSelectionEnd Then ' not sure if I like this that much...
                 Me.strOriginalText = laoDoc.Selection.Text
+            Else
+                Me.strOriginalText = ""
             End If
         End Sub
 
@@ -546,9 +551,9 @@ Partial Public Class wrdAppl
             Try
 
                 pintEnded = pintStart
-                ' pintEnd is clamped to the last index of the cached text and, being ByRef, is
+                ' pintEnd is clamped to the length of the cached text and, being ByRef, is
                 ' passed back. pintStart is also advanced past non-letters for the caller.
-                If pintEnd > Me.strOriginalText.Length - 1 Then pintEnd = Me.strOriginalText.Length - 1
+                If pintEnd > Me.strOriginalText.Length Then pintEnd = Me.strOriginalText.Length
 
                 If pintStart < pintEnd - 1 Then
                     Do While Not Char.IsLetter(Convert.ToChar(Me.strOriginalText.Substring(pintStart, 1)))
@@ -850,9 +855,10 @@ Partial Public Class wrdAppl
             rngStart.End = paraLoc.Range.End
             pintParagraphIndex = rngStart.Paragraphs.Count
 
-            ' Leaves the whole document selected and the cache refreshed, not the caller's
-            ' selection.
+            ' Refreshes the cache for the whole document, then gives the caller's selection back.
             Call InitSelectionToAll()
+            laoDoc.Selection.Start = intStart
+            laoDoc.Selection.End = intEnd
 
             Return paraLoc
         End Function

@@ -87,6 +87,16 @@ Public Class FootnoteTests
     End Sub
 
     <Fact>
+    Public Sub ANoteNumberThatIsNoWholeNumberIsInsertedAndNotCountedOn()
+        Dim word = WordWith("Alpha beta.")
+        word.Selection.Start = 5 : word.Selection.End = 5
+        Dim form As Form = OpenFootnotes(word)
+        OnUi(form, Sub() Control(form, "tbINnbr").Text = "1.5")
+        Click(form, "btnINinsert")
+        AssertDocument(form, word.ActiveDocument, "Alpha1.5 beta." & P & L & "1.5 " & P & L & P, "1.5", 5, 6, 7, 15, 16, 17, 18)
+    End Sub
+
+    <Fact>
     Public Sub EbookNotesFromAFileGoAfterEachPhrasesParagraphWithABlankLine()
         Dim word = WordWith("The dark night fell.", "A river ran by the town.")
         Dim form As Form = OpenFootnotes(word)
@@ -115,9 +125,9 @@ Public Class FootnoteTests
     Public Sub FileLinesNeedOneTildeARepeatKeepsTheFirstNoteAndAMissingPhraseIsReported()
         Dim word = WordWith("Night fell.")
         Dim form As Form = OpenFootnotes(word)
-        Dim messages As List(Of String) = InsertFromFile(form, "rbEbook", "night~Dark", "no tilde here", "a~b~c", "", "night~Other", "moon~Absent")
+        Dim messages As List(Of String) = InsertFromFile(form, "rbEbook", "night~Dark", "no tilde here", "a~b~c", "", "night~Other", "moon~Absent", "sun~Absent")
         Assert.Equal({"The following phrase occurs multiple times in the footnotes file. 'night'",
-                      "Phrase 'moon' does not exist in document."}, messages)
+                      "Phrase 'moon' does not exist in document.", "Phrase 'sun' does not exist in document."}, messages)
         AssertDocument(form, word.ActiveDocument, "Night1 fell." & P & L & "1 Dark" & P & L & P, "2", 5, 13, 14)
     End Sub
 End Class

@@ -66,6 +66,11 @@ Public Class PlotTests
             Assert.Equal("Beta intro" & vbCrLf, gGetPlotOverview("Beta"))
             Assert.Equal(2, CType(gPlots("Beta").plPlotSections(1), PlotSection).intTitleLevel)
 
+            ' The last plot may have a single section.
+            IO.File.WriteAllText(plots, "#~plottag:Intro:NHL:Alpha#a#~plottag:One:HLS#a1#~plottag:Intro:PHL:Beta#b")
+            gPlots.Clear()
+            Assert.Equal({"Alpha", "Beta"}, New StoryPlannerLibrary().arrPlots)
+
             IO.File.WriteAllText(plots, "#~plottag:Intro:NHL:Alpha#x" & vbCrLf & "#not a header#y" & vbCrLf)
             gPlots.Clear()
             Dim message = Threading.Tasks.Task.Run(AddressOf CloseMessageBox)

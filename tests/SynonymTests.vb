@@ -28,6 +28,7 @@ Public Class SynonymTests
             OnUi(window, Sub() page = window.GetType().GetMethod("GetPageToDisplay", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(window, {word}))
         Finally
             library.WordClosing()
+            WaitFor(Function() Field(library, "mfrmSynonym") Is Nothing)
         End Try
         Return page
     End Function

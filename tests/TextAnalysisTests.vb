@@ -66,6 +66,7 @@ Public Class TextAnalysisTests
     Public Sub RepetitionComplexColoursRepeatedWordRanges()
         Assert.Equal("The [dog ]saw the cat and the [dog ]ran.",
                      Check("The dog saw the cat and the dog ran.", "btnRepetition", AddressOf Complex))
+        Assert.Equal("The [dog ]saw the [dog]. It ran.", Check("The dog saw the dog. It ran.", "btnRepetition", AddressOf Complex))
     End Sub
 
     <Fact>
@@ -79,6 +80,7 @@ Public Class TextAnalysisTests
     Public Sub WasingFastColoursWasOrWereAndTheIngWord()
         Assert.Equal("She [was running] home. It was cold. They [were singing] loudly.",
                      Check("She was running home. It was cold. They were singing loudly.", "btnWasing"))
+        Assert.Equal("They [were singing]", Check("They were singing", "btnWasing"))
     End Sub
 
     <Fact>
@@ -170,6 +172,9 @@ Public Class TextAnalysisTests
         Assert.Equal(text, Check(text, "btnRepetition", range("40")))
         Assert.Equal("A [dog] sat by the gate for a very long while before another [dog] came.",
                      Check(text, "btnRepetition", range("80")))
+        ' A window that ends inside a word takes the whole word, in the text's second half too.
+        Assert.Equal("Far away in a quiet town one [dog] ran and my [dog] sat.",
+                     Check("Far away in a quiet town one dog ran and my dog sat.", "btnRepetition", range("17")))
         Assert.Equal(text, Check(text, "btnRepetition", Sub(form)
                                                             range("40")(form)
                                                             Complex(form)
