@@ -264,9 +264,9 @@ Public Class ChangeDefaults
     End Sub
 
     ''' <summary>
-    ''' Each comma ends a piece, and spaces are kept. For example "was, were,,am" becomes {"was", "
-    ''' were", "", "am"}, and a trailing comma adds a final "". The array ends with exactly as many
-    ''' entries as there are pieces. An empty string returns with pstrWords unchanged.
+    ''' Each comma ends a piece. Pieces are trimmed and empty ones left out, so "was, were,,am"
+    ''' becomes {"was", "were", "am"}; only a trailing comma still adds a final "". The array ends
+    ''' with exactly as many entries as it keeps. An empty string returns with pstrWords unchanged.
     ''' </summary>
     Private Sub extractSearchStrings(ByRef pstrWords() As String, ByVal pstrWithCommas As String)
         ' extract strings delimited with commas and place into array starting at 0
@@ -279,14 +279,14 @@ Public Class ChangeDefaults
             intPtr1 = pstrWithCommas.IndexOf(",")
             Do While intPtr1 <> -1
                 ReDim Preserve pstrWords(intIndex)
-                pstrWords(intIndex) = Microsoft.VisualBasic.Left(pstrWithCommas, intPtr1)
+                pstrWords(intIndex) = Microsoft.VisualBasic.Left(pstrWithCommas, intPtr1).Trim
                 pstrWithCommas = Microsoft.VisualBasic.Right(pstrWithCommas, pstrWithCommas.Length - (intPtr1 + 1))
                 intPtr1 = pstrWithCommas.IndexOf(",")
-                intIndex = intIndex + 1
+                If pstrWords(intIndex) <> "" Then intIndex = intIndex + 1
             Loop
             ' last case
             ReDim Preserve pstrWords(intIndex)
-            pstrWords(intIndex) = pstrWithCommas
+            pstrWords(intIndex) = pstrWithCommas.Trim
         End If
     End Sub
 

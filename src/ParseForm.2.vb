@@ -880,8 +880,9 @@ Partial Public Class ParseForm
         pblnFound = blnFound
         intLen = pstrFind.Length
         blnFound = wordFound(pstrFind, intStart, pintEnd)
-        ' wordFound sets intStart to -1 when nothing more is found, which ends the loop.
-        While ((intStart <> -1) And (intStart + intLen) <= pintEnd)
+        ' wordFound sets intStart to -1 when nothing more is found, which ends the loop. An empty
+        ' word is never found, and the loop would not move on from it.
+        While ((intStart <> -1) And intLen > 0 And (intStart + intLen) <= pintEnd)
             If blnFound Then
                 pblnFound = blnFound
                 rtbEdit.MarkSelection(intStart, intLen)

@@ -126,7 +126,7 @@ Public Class TextAnalysisTests
         Try
             ChangeButton(word, library, "btn12", Sub(defaults)
                                                      Control(defaults, "tbText").Text = "Night"
-                                                     Control(defaults, "tbSearchStr").Text = "night,moon"
+                                                     Control(defaults, "tbSearchStr").Text = ", night, moon,"
                                                      Control(defaults, "tbHelp").Text = "Finds the night."
                                                  End Sub)
             NextWindow(word, library, Sub(form)
