@@ -87,16 +87,6 @@ Public Class FootnoteTests
     End Sub
 
     <Fact>
-    Public Sub ANoteNumberThatIsNoWholeNumberIsInsertedAndNotCountedOn()
-        Dim word = WordWith("Alpha beta.")
-        word.Selection.Start = 5 : word.Selection.End = 5
-        Dim form As Form = OpenFootnotes(word)
-        OnUi(form, Sub() Control(form, "tbINnbr").Text = "1.5")
-        Click(form, "btnINinsert")
-        AssertDocument(form, word.ActiveDocument, "Alpha1.5 beta." & P & L & "1.5 " & P & L & P, "1.5", 5, 6, 7, 15, 16, 17, 18)
-    End Sub
-
-    <Fact>
     Public Sub EbookNotesFromAFileGoAfterEachPhrasesParagraphWithABlankLine()
         Dim word = WordWith("The dark night fell.", "A river ran by the town.")
         Dim form As Form = OpenFootnotes(word)

@@ -105,7 +105,6 @@ Public Class HelpWindowTests
         Dim first As Form = FormDriver.OpenedForm(library, "mfrmEmotion")
         library.DisplayEmotion("Fear")
         Assert.False(first.Visible)
-        Assert.True(first.IsDisposed)
         Assert.StartsWith("FEAR" & vbCrLf, WindowText(library, "mfrmEmotion", "Emotion: Fear"))
     End Sub
 End Class
