@@ -135,7 +135,7 @@ Public Class FootNoteForm
 
         ' No note is inserted while notes from a file are being inserted.
         If Not mthdInsertFromFile Is Nothing AndAlso mthdInsertFromFile.IsAlive Then Exit Sub
-        ' NOTE: nestep 1 added this stub as a path to an empty dummy last paragraph.
+        ' NOTE: This adds a path to an empty dummy last paragraph.
         ' This will cause insert to work in the usual dummy para behaviour that deletes any empty Para just past the end of the new record insert.
         ' This temp load stub method is used while empty paragraph aren;t tolral;ed at the end of documents.
         mdocAllParagraphs = rtbEdit.GetParagraphs()
