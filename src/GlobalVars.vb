@@ -9,7 +9,7 @@ Friend Module GlobalVars
     Public gstrWorkingTitle As String
     Public Const NbrOfCharacters As Integer = 8
     Public Const NbrOfDramEls As Integer = 8
-    Public Const StNdxDE As Integer = 8 + 1
+    Public Const StNdxDE As Integer = NbrOfCharacters + 1
     Public gstrRichText As String
     Public gstrPath As String
     Public gobjProcess As Process
@@ -397,13 +397,12 @@ Friend Module GlobalVars
         If Not IO.Directory.Exists(strApplDataFolderPath) Then
             CreateSPTFolder(strApplDataFolderPath, lblnOK)
         Else
-            ' The file name is repeated here and must match gstrDefaultFileName.
-            Dim fi As New IO.FileInfo(strApplDataFolderPath & "button.spd")
+            Dim fi As New IO.FileInfo(strApplDataFolderPath & gstrDefaultFileName)
             If fi.Exists Then
                 ' An empty file holds no records for gReadDefaultFile, so it is deleted and
                 ' regenerated.
                 If fi.Length = 0 Then
-                    IO.File.Delete(strApplDataFolderPath & "button.spd")
+                    IO.File.Delete(strApplDataFolderPath & gstrDefaultFileName)
                     gCreateDefFile(strApplDataFolderPath)
                 End If
             Else
