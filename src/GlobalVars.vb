@@ -469,7 +469,7 @@ Friend Module GlobalVars
     ''' corruption.
     ''' </summary>
     Private Function GetPlotHeader(pstrHeader As String, ByRef pstrPlotName As String) As PlotSection
-        Dim tstrResult As String() = pstrHeader.Split(CType(":", Char))
+        Dim tstrResult As String() = pstrHeader.Split(":"c)
         Dim lintLevel As Integer = 2
         pstrPlotName = ""
         Dim lpsfs As New PlotSection("")
@@ -519,9 +519,9 @@ Friend Module GlobalVars
                         ' headers and the following even index is that header's body. For example,
                         ' "#H1#b1#H2#b2" splits into "", "H1", "b1", "H2", "b2". A "#" inside
                         ' section text would shift this pairing.
-                        Dim tstrResults() As String = strTotPlots.Split(CType("#", Char))
+                        Dim tstrResults() As String = strTotPlots.Split("#"c)
                         ' A last header with no "#" after it gets an empty body.
-                        If tstrResults.Length Mod 2 = 0 Then tstrResults = (strTotPlots & "#").Split(CType("#", Char))
+                        If tstrResults.Length Mod 2 = 0 Then tstrResults = (strTotPlots & "#").Split("#"c)
                         Dim lpl As Plot = New Plot
                         Dim strCurPlot As String = ""
                         Dim strPrevPlot As String = ""

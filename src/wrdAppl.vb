@@ -102,7 +102,7 @@ Partial Public Class wrdAppl
 
     ' set color of a range of characters here....
     Public Sub SetRangeColorByRange(ByRef rngWord As Range, ByVal pclrRange As System.Drawing.Color)
-        laoDoc.ActiveDocument.Range(Convert.ToInt64(rngWord.Start), Convert.ToInt64(rngWord.End)).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
+        laoDoc.ActiveDocument.Range(rngWord.Start, rngWord.End).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
     End Sub
 
     Public Sub SetRangeColor(ByVal pintStart As Integer, ByVal pintEnd As Integer, ByVal pclrRange As System.Drawing.Color)
@@ -167,7 +167,7 @@ Partial Public Class wrdAppl
         For Each value In laoDoc.Selection.Words
             ' Maps progress onto 1 to 99; for example, i = 50 of 200 words gives 25.5, rounded to
             ' 26. i counts only kept words, so skipped words hold the bar back.
-            intPctDone = Convert.ToInt32(CDbl(i) / CDbl(intMaxCount) * 98 + 1)
+            intPctDone = Convert.ToInt32(i / intMaxCount * 98 + 1)
             mpbarProc.BarValue(intPctDone)
             mpbarProc.BarRefresh()
             mpbarProc.BarVisible(True)
@@ -642,7 +642,7 @@ Partial Public Class wrdAppl
             For Each value In laoDoc.Selection.Words
                 ' Maps progress onto 1 to 99; for example, i = 50 of 200 words gives 25.5, rounded
                 ' to 26. i counts only kept words, so skipped words hold the bar back.
-                intPctDone = Convert.ToInt32(CDbl(i) / CDbl(intMaxCount) * 98 + 1)
+                intPctDone = Convert.ToInt32(i / intMaxCount * 98 + 1)
                 mpbar.BarValue(intPctDone)
                 mpbar.BarRefresh()
                 mpbar.BarVisible(True)
