@@ -164,7 +164,7 @@ Public Class FootNoteForm
             ' Cursor position within its paragraph. For example, a paragraph starting at 100 with
             ' the cursor at 112 gives 12, so a marker "3" is superscripted from 12 to 13.
             Dim pintOffset As Integer = lngStartNote - pagrFootParaNote.Range.Start
-            rtbEdit.InsertTextIntoParagraph(pagrFootParaNote, lngStartNote - pagrFootParaNote.Range.Start, pstrNoteIndicator)
+            rtbEdit.InsertTextIntoParagraph(pagrFootParaNote, pintOffset, pstrNoteIndicator)
             rtbEdit.SetParagraphRangeSuperscript(pagrFootParaNote, pintOffset, pintOffset + pstrNoteIndicator.Length, True)
 
 

@@ -415,7 +415,6 @@ Partial Public Class ParseForm
             If (rtbEdit.SelectionEnd = rtbEdit.SelectionStart()) Then
                 Exit Sub
             End If
-            Dim frmDialog As DialogBox = New DialogBox("Enter range (in characters) to search for repetitions: ", "Repetition Range", "int")
             intStart = rtbEdit.SelectionStart()
             intSelectionLength = rtbEdit.SelectionEnd - intStart
             ' The box value is kept globally, so applInit shows it again when the form is next
@@ -494,7 +493,6 @@ Partial Public Class ParseForm
             If (rtbEdit.SelectionEnd = rtbEdit.SelectionStart()) Then
                 Exit Sub
             End If
-            Dim frmDialog As DialogBox = New DialogBox("Enter range (in characters) to search for repetitions: ", "Repetition Range", "int")
             intSelectionStart = rtbEdit.SelectionStart()
             intSelectionEnd = rtbEdit.SelectionEnd()
             intSelectionLength = intSelectionEnd - intSelectionStart

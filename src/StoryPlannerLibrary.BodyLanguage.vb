@@ -151,8 +151,6 @@ Partial Public Class StoryPlannerLibrary
     ''' </summary>
     Private Function getBodyLanguageText(ByVal pintIndex As Integer) As String
 
-        Dim strTemp As String
-
         If pintIndex >= 0 Then
             getBodyLanguageText = gstrBodyLanguages(pintIndex)
         Else
@@ -161,8 +159,7 @@ Partial Public Class StoryPlannerLibrary
         ' The source line is added after both the entry and the prompt. Each entry already ends in
         ' vbCrLf, so index 50 gives the SURPRISED entry, then a blank line, then "Found online."
         ' on its own line.
-        strTemp = getBodyLanguageText & vbCrLf & vbCrLf & "Found online."
-        Return strTemp
+        Return getBodyLanguageText & vbCrLf & vbCrLf & "Found online."
     End Function
 
     ''' <summary>

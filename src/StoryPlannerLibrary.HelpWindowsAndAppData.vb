@@ -120,16 +120,13 @@ Partial Public Class StoryPlannerLibrary
     ''' </summary>
     Private Function getMentalDisorderNdx(strMentalDisorder As String) As Integer
         'Strategy: Find the Mental Disorder name, case insensitive, in the array
-        Dim strSearch As String
         Dim i As Integer
-        'initialize search string
-        strSearch = strMentalDisorder
         'search array until we find the name
         getMentalDisorderNdx = -1
         ' This reads arrMentalDisorders.Length, so buildMentalDisorderArray must have run first.
         ' Any exception is caught in showMentalDisorders, and then no window opens.
         For i = 0 To arrMentalDisorders.Length - 1
-            If String.Compare(strSearch, arrMentalDisorders(i), True) = 0 Then
+            If String.Compare(strMentalDisorder, arrMentalDisorders(i), True) = 0 Then
                 'set current Mental Disorder to this one
                 Return i
             End If
@@ -202,25 +199,22 @@ Partial Public Class StoryPlannerLibrary
     ''' returns -1, which getCharacterText turns into an empty text.
     ''' </summary>
     Private Function getCharacterNdx(strCharacter As String) As Integer
-        Dim strSearch As String
-        'initialize search string
-        strSearch = strCharacter
         getCharacterNdx = -1
-        If String.Compare(strSearch, "Protagonist", True) = 0 Then
+        If String.Compare(strCharacter, "Protagonist", True) = 0 Then
             getCharacterNdx = 0
-        ElseIf String.Compare(strSearch, "Antagonist", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Antagonist", True) = 0 Then
             getCharacterNdx = 1
-        ElseIf String.Compare(strSearch, "Sidekick", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Sidekick", True) = 0 Then
             getCharacterNdx = 2
-        ElseIf String.Compare(strSearch, "Nemesis", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Nemesis", True) = 0 Then
             getCharacterNdx = 3
-        ElseIf String.Compare(strSearch, "Reason", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Reason", True) = 0 Then
             getCharacterNdx = 4
-        ElseIf String.Compare(strSearch, "Emotion", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Emotion", True) = 0 Then
             getCharacterNdx = 5
-        ElseIf String.Compare(strSearch, "Skeptic", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Skeptic", True) = 0 Then
             getCharacterNdx = 6
-        ElseIf String.Compare(strSearch, "Guardian", True) = 0 Then
+        ElseIf String.Compare(strCharacter, "Guardian", True) = 0 Then
             getCharacterNdx = 7
         End If
     End Function
@@ -270,21 +264,18 @@ Partial Public Class StoryPlannerLibrary
     ''' gives an empty text rather than an error.
     ''' </summary>
     Private Function getDramaticElText(strDramaticEl As String) As String
-        Dim strSearch As String
-        'initialize search string
-        strSearch = strDramaticEl
         getDramaticElText = ""
-        If String.Compare(strSearch, "StoryAndPlot", True) = 0 Then
+        If String.Compare(strDramaticEl, "StoryAndPlot", True) = 0 Then
             getDramaticElText = gstrStoryAndPlotQuests
-        ElseIf String.Compare(strSearch, "Passion", True) = 0 Then
+        ElseIf String.Compare(strDramaticEl, "Passion", True) = 0 Then
             getDramaticElText = gstrPassionQuests
-        ElseIf String.Compare(strSearch, "Theme", True) = 0 Then
+        ElseIf String.Compare(strDramaticEl, "Theme", True) = 0 Then
             getDramaticElText = gstrThemeQuests
-        ElseIf String.Compare(strSearch, "Premise", True) = 0 Then
+        ElseIf String.Compare(strDramaticEl, "Premise", True) = 0 Then
             getDramaticElText = gstrPremiseQuests
-        ElseIf String.Compare(strSearch, "Inner Conflict", True) = 0 Then
+        ElseIf String.Compare(strDramaticEl, "Inner Conflict", True) = 0 Then
             getDramaticElText = gstrConflictQuests
-        ElseIf String.Compare(strSearch, "MoreConsiderations", True) = 0 Then
+        ElseIf String.Compare(strDramaticEl, "MoreConsiderations", True) = 0 Then
             getDramaticElText = gstrGeneralQuests
         End If
     End Function
@@ -464,11 +455,6 @@ Partial Public Class StoryPlannerLibrary
     End Sub
     Public Sub ResetAppData()
         'deletes and rebuilds application data.
-        Dim myAssem As System.Reflection.Assembly
-        myAssem = System.Reflection.Assembly.GetExecutingAssembly()
-        Dim AssemUri As New Uri(myAssem.CodeBase)
-        Dim dirPath As String
-        dirPath = StructuresPath()
         ' This removes the whole data folder, user-saved structures included, before rebuilding it
         ' from the installation copies. If the folder does not exist, Directory.Delete throws to
         ' the caller and nothing is rebuilt.

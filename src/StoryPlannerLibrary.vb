@@ -386,8 +386,7 @@ Partial Public Class StoryPlannerLibrary
     ''' sit there.
     ''' </summary>
     Public Sub help()
-        Dim strAppFolder As String = AppFolder()
-        System.Windows.Forms.Help.ShowHelp(Me, strAppFolder & "helpfiles\StoryPlannerTools.chm")
+        System.Windows.Forms.Help.ShowHelp(Me, AppFolder() & "helpfiles\StoryPlannerTools.chm")
 
     End Sub
 
