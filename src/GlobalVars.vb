@@ -37,7 +37,7 @@ Friend Module GlobalVars
     Public gfrmUserNotes As Form
     Public gfrmTextAnal As Form
     Public gfrmEmotions As Form
-    Public gfrnBodyLanguage As Form
+    Public gfrmBodyLanguage As Form
     ''' <summary>
     ''' The following variable defines the default search-and-counter file.
     ''' </summary>

@@ -306,7 +306,7 @@ Partial Public Class ParseForm
         mthdSentence.Start()
     End Sub
     Private Sub CheckSentenceLength()
-        Dim coTR As Word.Sentences
+        Dim coSentences As Word.Sentences
         Dim wrdSent As Word.Range
         Dim intProgress As Integer
         Dim strMessage As String
@@ -322,7 +322,7 @@ Partial Public Class ParseForm
             If rtbEdit.SelectionEnd = rtbEdit.SelectionStart() Then
                 Exit Sub
             End If
-            coTR = rtbEdit.GetSentences
+            coSentences = rtbEdit.GetSentences
             rtbEdit.InitSelection()
 
             pbarParse.InitBar(1, 100, 1, True)
@@ -330,7 +330,7 @@ Partial Public Class ParseForm
             SetDoneLable("Parsing sentences")
             strMessage = "DONE"
             intCounter = 0
-            For Each wrdSent In coTR
+            For Each wrdSent In coSentences
                 If mblnCancel Then
                     strMessage = "CANCELED"
                     Exit For
@@ -344,7 +344,7 @@ Partial Public Class ParseForm
                 End If
                 ' Maps progress onto 1..99. With 200 sentences, step 50 gives 50 / 200 * 98 + 1 =
                 ' 25.5, which Convert.ToInt32 rounds to 26.
-                intProgress = Convert.ToInt32(intCounter / coTR.Count * 98 + 1)
+                intProgress = Convert.ToInt32(intCounter / coSentences.Count * 98 + 1)
                 pbarParse.BarValue(intProgress)
                 pbarParse.BarRefresh()
                 intCounter += 1
@@ -477,7 +477,7 @@ Partial Public Class ParseForm
 
     Private Sub CheckForRepetitionsComplex()
 
-        Dim coTRAS() As Word.Range
+        Dim coWords() As Word.Range
         Dim intCounter As Integer
         Dim intRepetitionLength As Integer
         Dim wrdCheck As Word.Range
@@ -501,23 +501,23 @@ Partial Public Class ParseForm
             SetDoneLable("Extracting words from selection")
 
             rtbEdit.CallingForm = Me
-            coTRAS = rtbEdit.GetWords()
+            coWords = rtbEdit.GetWords()
             rtbEdit.InitSelection()
             pbarParse.InitBar(1, 100, 1, True)
             intProgress = 1
             ' Nothing from GetWords skips the search and goes straight to DONE.
-            If Not coTRAS Is Nothing Then
+            If Not coWords Is Nothing Then
                 SetDoneLable("Looking for repetitions")
                 Dim intHoldCount As Integer = 0
                 ' Pairs each word with the words that follow it within the range. With range 100
                 ' and a word starting at 120, later words starting before 220 are compared.
-                For intCounter = 0 To coTRAS.Length - 1
+                For intCounter = 0 To coWords.Length - 1
                     If mblnCancel Then
                         strMsg = "CANCELED"
                         Exit For 'Exit if cancel button has been clicked
                     End If
-                    wrdCheck = coTRAS(intCounter)
-                    intProgress = Convert.ToInt32(intCounter / coTRAS.Length * 98 + 1)
+                    wrdCheck = coWords(intCounter)
+                    intProgress = Convert.ToInt32(intCounter / coWords.Length * 98 + 1)
                     pbarParse.BarValue(intProgress)
                     If mblnCloseForm Then
                         Exit For
@@ -530,16 +530,16 @@ Partial Public Class ParseForm
                         intNdx = intCounter + 1
                         blnChanged = False
                         ' Every later word up to the array's last element is compared.
-                        If intNdx < coTRAS.Length Then
-                            While coTRAS(intNdx).Start - wrdCheck.Start < intRepetitionLength
+                        If intNdx < coWords.Length Then
+                            While coWords(intNdx).Start - wrdCheck.Start < intRepetitionLength
                                 ' Texts are compared case-insensitively and trimmed, so ranges
                                 ' that differ only in trailing spaces match.
-                                If wrdCheck.Text.Trim.ToLower() = coTRAS(intNdx).Text.Trim.ToLower() Then
+                                If wrdCheck.Text.Trim.ToLower() = coWords(intNdx).Text.Trim.ToLower() Then
                                     blnChanged = True
-                                    rtbEdit.SetRangeColorByRange(coTRAS(intNdx), btnRepetition.BackColor)
+                                    rtbEdit.SetRangeColorByRange(coWords(intNdx), btnRepetition.BackColor)
                                 End If
                                 intNdx += 1
-                                If intNdx >= coTRAS.Length Then
+                                If intNdx >= coWords.Length Then
                                     Exit While
                                 End If
                             End While
@@ -715,7 +715,7 @@ Partial Public Class ParseForm
 
     Private Sub CheckForWasingComplex()
 
-        Dim coTR() As Word.Range
+        Dim coWords() As Word.Range
         Dim wrdCheck As Word.Range
         Dim intCounter As Integer
         Dim intProgress As Integer
@@ -728,20 +728,20 @@ Partial Public Class ParseForm
         If rtbEdit.SelectionEnd <> rtbEdit.SelectionStart Then
             SetDoneLable("Extracting words from selection")
             rtbEdit.CallingForm = Me
-            coTR = rtbEdit.GetWords()
+            coWords = rtbEdit.GetWords()
             rtbEdit.InitSelection()
 
             pbarParse.InitBar(1, 100, 1, True)
             intProgress = 1
-            If Not coTR Is Nothing Then
+            If Not coWords Is Nothing Then
                 ' Stops one before the last element because each match reads the next range.
-                For intCounter = 0 To coTR.Length - 2
-                    wrdCheck = coTR(intCounter)
+                For intCounter = 0 To coWords.Length - 2
+                    wrdCheck = coWords(intCounter)
                     'Proceed since was ing can only appear as Phrase "was writing."
                     strText = wrdCheck.Text.Trim.ToLower
                     ' Trimmed and lowered, so Was, WERE and a trailing space all match.
                     If strText = "was" Or strText = "were" Then
-                        Dim wrdWasing As Word.Range = coTR(intCounter + 1)
+                        Dim wrdWasing As Word.Range = coWords(intCounter + 1)
                         ' The ing test is case-sensitive, so ING does not match.
                         strText = Strings.Right(wrdWasing.Text.Trim, 3)
                         If strText = "ing" Then
@@ -756,7 +756,7 @@ Partial Public Class ParseForm
                     If mblnCloseForm Then
                         Exit For
                     End If
-                    intProgress = Convert.ToInt32(intCounter / coTR.Length * 98 + 1)
+                    intProgress = Convert.ToInt32(intCounter / coWords.Length * 98 + 1)
                     pbarParse.BarValue(intProgress)
                     ' This runs on the worker thread, so Show is sent to the form's own thread.
                     Me.Invoke(New MethodInvoker(AddressOf Me.Show))
