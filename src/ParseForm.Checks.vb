@@ -508,7 +508,6 @@ Partial Public Class ParseForm
             ' Nothing from GetWords skips the search and goes straight to DONE.
             If Not coWords Is Nothing Then
                 SetDoneLable("Looking for repetitions")
-                Dim intHoldCount As Integer = 0
                 ' Pairs each word with the words that follow it within the range. With range 100
                 ' and a word starting at 120, later words starting before 220 are compared.
                 For intCounter = 0 To coWords.Length - 1
@@ -615,8 +614,6 @@ Partial Public Class ParseForm
     ''' findString are swallowed, and the result then stays as findString last set it.
     ''' </summary>
     Private Function findRepetitions(ByVal pstrWord As String, ByVal pintStart As Integer, ByVal pintEnd As Integer, ByVal pColor As Color) As Boolean
-        Dim blnSecondLowerCase As Boolean = False
-        Dim blnSecondUpperCase As Boolean = False
         Dim blnFound As Boolean = False
         Dim blnTest As Boolean = False
         If (pintEnd - pintStart) >= pstrWord.Length Then
@@ -627,7 +624,7 @@ Partial Public Class ParseForm
 
             End Try
 
-            If blnFound Or blnSecondLowerCase Or blnSecondUpperCase Then
+            If blnFound Then
                 blnTest = True
             Else
                 blnTest = False

@@ -482,11 +482,8 @@ Partial Public Class wrdAppl
             ' the prior association of a word object and paragraph will now become confused and they will both need to be recalculated...
 
             Dim blnRtrn As Boolean
-            Dim intEnd As Integer
 
             blnRtrn = True
-            intEnd = laoDoc.Selection.Start
-            intEnd = laoDoc.Selection.End
 
             laoDoc.Selection.End = pintEnd
             laoDoc.Selection.Start = pintStart
