@@ -9,7 +9,7 @@ Partial Public Class wrdAppl
     ''' The selection is cached at construction or on the last InitSelection. Text-offset methods
     ''' use that cache, while Text and RtfLength read the live selection.
     ''' </summary>
-    Private laoDoc As Microsoft.Office.Interop.Word.Application ' reference variable to the Word application and document.
+    Private laoWord As Microsoft.Office.Interop.Word.Application ' reference variable to the Word application and document.
     Private intOriginalSelectionStart As Integer ' store original selection range for revert
     Private intOriginalSelectionEnd As Integer
     Private strOriginalText As String
@@ -22,7 +22,7 @@ Partial Public Class wrdAppl
 
     ' initializer accepts reference to the host wordprocessor
     Public Sub New(ByRef aoWord As Microsoft.Office.Interop.Word.Application, ByRef pbar As myProgressBar)
-        Me.laoDoc = aoWord
+        Me.laoWord = aoWord
         mpbarProc = pbar
         Me.InitSelection()
     End Sub
@@ -42,11 +42,11 @@ Partial Public Class wrdAppl
     ' return the word content of the current selection
     Public Property Text() As String
         Get
-            Return Me.laoDoc.Selection.Text
+            Return Me.laoWord.Selection.Text
         End Get
         Set(ByVal pstrToPut As String)
             ' Replaces the live selection's text without updating the cache.
-            Me.laoDoc.Selection.Text = pstrToPut
+            Me.laoWord.Selection.Text = pstrToPut
         End Set
     End Property
 
@@ -58,7 +58,7 @@ Partial Public Class wrdAppl
 
     Public ReadOnly Property RtfLength() As Integer
         Get
-            Return laoDoc.Selection.End - laoDoc.Selection.Start
+            Return laoWord.Selection.End - laoWord.Selection.Start
         End Get
     End Property
 
@@ -76,19 +76,19 @@ Partial Public Class wrdAppl
     End Property
 
     Public Sub InitSelection()
-        Me.intOriginalSelectionStart = laoDoc.Selection.Start
-        Me.intOriginalSelectionEnd = laoDoc.Selection.End
+        Me.intOriginalSelectionStart = laoWord.Selection.Start
+        Me.intOriginalSelectionEnd = laoWord.Selection.End
         ' An empty selection empties strOriginalText, so no text-offset method reads the text of
         ' an earlier selection.
         If Me.intOriginalSelectionStart <> Me.intOriginalSelectionEnd Then
-            Me.strOriginalText = laoDoc.Selection.Text
+            Me.strOriginalText = laoWord.Selection.Text
         Else
             Me.strOriginalText = ""
         End If
     End Sub
 
     Public Function GetSelection() As String
-        Return laoDoc.Selection.Text
+        Return laoWord.Selection.Text
     End Function
 
     Public Sub MarkSelection(ByVal intStart As Integer, ByVal intLength As Integer)
@@ -102,7 +102,7 @@ Partial Public Class wrdAppl
 
     ' set color of a range of characters here....
     Public Sub SetRangeColorByRange(ByRef rngWord As Range, ByVal pclrRange As System.Drawing.Color)
-        laoDoc.ActiveDocument.Range(rngWord.Start, rngWord.End).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
+        laoWord.ActiveDocument.Range(rngWord.Start, rngWord.End).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
     End Sub
 
     Public Sub SetRangeColor(ByVal pintStart As Integer, ByVal pintEnd As Integer, ByVal pclrRange As System.Drawing.Color)
@@ -112,13 +112,13 @@ Partial Public Class wrdAppl
         ' selection end. For example, end 500, text length 100 and offset 10 give 410.
         intLocStart = Me.intOriginalSelectionEnd - (Me.strOriginalText.Length - pintStart)
         intLocEnd = Me.intOriginalSelectionEnd - (Me.strOriginalText.Length - pintEnd)
-        laoDoc.ActiveDocument.Range(intLocStart, intLocEnd).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
+        laoWord.ActiveDocument.Range(intLocStart, intLocEnd).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
     End Sub
 
     Public Function GetRangeColor(ByVal pintStart As Integer, ByVal pintEnd As Integer) As System.Drawing.Color
         ' Takes document positions, unlike SetRangeColor, which takes offsets into the cached
         ' text.
-        GetRangeColor = System.Drawing.ColorTranslator.FromOle(CInt(laoDoc.ActiveDocument.Range(pintStart, pintEnd).Font.Color))
+        GetRangeColor = System.Drawing.ColorTranslator.FromOle(CInt(laoWord.ActiveDocument.Range(pintStart, pintEnd).Font.Color))
     End Function
 
     Public Function Find(ByVal strToFind As String, ByVal pintStart As Integer, ByVal pintEnd As Integer) As Integer
@@ -145,7 +145,7 @@ Partial Public Class wrdAppl
     End Function
 
     Public Function GetSentences() As Microsoft.Office.Interop.Word.Sentences
-        Return laoDoc.Selection.Sentences
+        Return laoWord.Selection.Sentences
     End Function
 
     Public Function GetWords() As Microsoft.Office.Interop.Word.Range()
@@ -159,12 +159,12 @@ Partial Public Class wrdAppl
         ' after each word, so the word in hand is kept.
         mblnCancel = False
 
-        intMaxCount = laoDoc.Selection.Words.Count
+        intMaxCount = laoWord.Selection.Words.Count
         i = 0
         mpbarProc.InitBar(1, 100, 1, True)
 
         intPctDone = 1
-        For Each value In laoDoc.Selection.Words
+        For Each value In laoWord.Selection.Words
             ' Maps progress onto 1 to 99; for example, i = 50 of 200 words gives 25.5, rounded to
             ' 26. i counts only kept words, so skipped words hold the bar back.
             intPctDone = Convert.ToInt32(i / intMaxCount * 98 + 1)
@@ -311,7 +311,7 @@ Partial Public Class wrdAppl
         ''' rtbWord is a value type, so a copy has its own cache, and refreshing through a copy
         ''' leaves the original stale.
         ''' </summary>
-        Public laoDoc As Microsoft.Office.Interop.Word.Application ' reference variable to the Word application and document.
+        Public laoWord As Microsoft.Office.Interop.Word.Application ' reference variable to the Word application and document.
         Public intOriginalSelectionStart As Integer ' store original selection range for revert
         Public intOriginalSelectionEnd As Integer
         Public strOriginalText As String
@@ -324,40 +324,40 @@ Partial Public Class wrdAppl
 
         ' initializer accepts reference to the host wordprocessor
         Public Sub New(ByRef aoWord As Microsoft.Office.Interop.Word.Application, ByRef pbar As myProgressBar)
-            Me.laoDoc = aoWord
+            Me.laoWord = aoWord
             Me.mpbar = pbar
             Me.InitSelection()
         End Sub
 
         Public Sub InitSelection()
-            Me.intOriginalSelectionStart = laoDoc.Selection.Start
-            Me.intOriginalSelectionEnd = laoDoc.Selection.End
+            Me.intOriginalSelectionStart = laoWord.Selection.Start
+            Me.intOriginalSelectionEnd = laoWord.Selection.End
             ' An empty selection empties strOriginalText, so no text-offset method reads the text
             ' of an earlier selection.
             If Me.intOriginalSelectionStart <> Me.intOriginalSelectionEnd Then ' not sure if I like this that much...
-                Me.strOriginalText = laoDoc.Selection.Text
+                Me.strOriginalText = laoWord.Selection.Text
             Else
                 Me.strOriginalText = ""
             End If
         End Sub
 
         Public Sub InitSelectionToAll()
-            laoDoc.Selection.Start = 0
-            laoDoc.Selection.End = laoDoc.ActiveDocument.Range.End
-            Me.intOriginalSelectionStart = laoDoc.Selection.Start
-            Me.intOriginalSelectionEnd = laoDoc.Selection.End
+            laoWord.Selection.Start = 0
+            laoWord.Selection.End = laoWord.ActiveDocument.Range.End
+            Me.intOriginalSelectionStart = laoWord.Selection.Start
+            Me.intOriginalSelectionEnd = laoWord.Selection.End
 
             ' Only an empty document reaches this, since the whole document was just selected; the
             ' cache then keeps its earlier text.
             If Me.intOriginalSelectionStart = Me.intOriginalSelectionEnd Then ' not sure if I like this that much...
                 MsgBox("You have not selected any text for analysis.", MsgBoxStyle.Information, "Selection Error")
             Else
-                Me.strOriginalText = laoDoc.Selection.Text
+                Me.strOriginalText = laoWord.Selection.Text
             End If
         End Sub
 
         Public Function GetSelection() As String
-            Return laoDoc.Selection.Text
+            Return laoWord.Selection.Text
         End Function
 
         Public Sub MarkSelection(ByVal intStart As Integer, ByVal intLength As Integer)
@@ -394,8 +394,8 @@ Partial Public Class wrdAppl
 
             Try ' this is to searach through entire document...
 
-                intStart = laoDoc.Selection.Start
-                intEnd = laoDoc.Selection.End
+                intStart = laoWord.Selection.Start
+                intEnd = laoWord.Selection.End
                 ' This selects the whole document and refreshes the cache, so afterwards
                 ' OriginalText, SelectionStart, SelectionEnd and the text offsets all refer to the
                 ' whole document.
@@ -403,10 +403,10 @@ Partial Public Class wrdAppl
 
                 ' With End still at the document end, the search runs from pintStartFrom to the
                 ' end of the document.
-                laoDoc.Selection.Start = pintStartFrom ' turns out this will work at just a location...
+                laoWord.Selection.Start = pintStartFrom ' turns out this will work at just a location...
 
                 Dim objToFind As Object = strToFind ' phrase to find
-                Dim oFind As Word.Find = laoDoc.Selection.Find
+                Dim oFind As Word.Find = laoWord.Selection.Find
 
                 Dim objMatchWholeWord As Object = True
                 Dim oFound As Boolean = oFind.Execute(FindText:=objToFind, _
@@ -414,8 +414,8 @@ Partial Public Class wrdAppl
 
                 If oFound Then ' if the phrase is in the document.......
                     ' A successful Execute moves the selection onto the match.
-                    pintStart = laoDoc.Selection.Start
-                    pintEnd = laoDoc.Selection.End
+                    pintStart = laoWord.Selection.Start
+                    pintEnd = laoWord.Selection.End
                 Else
                     pintStart = -1
                     pintEnd = -1
@@ -424,8 +424,8 @@ Partial Public Class wrdAppl
 
                 ' This is skipped when an exception is raised, which leaves the whole document
                 ' selected.
-                laoDoc.Selection.Start = intStart
-                laoDoc.Selection.End = intEnd
+                laoWord.Selection.Start = intStart
+                laoWord.Selection.End = intEnd
             Catch ex As Exception
                 MsgBox("Find In Document error: " & ex.Message)
 
@@ -440,16 +440,16 @@ Partial Public Class wrdAppl
 
             Try ' this is to searach through entire document...
 
-                intStart = laoDoc.Selection.Start
-                intEnd = laoDoc.Selection.End
+                intStart = laoWord.Selection.Start
+                intEnd = laoWord.Selection.End
                 ' The backward search covers only pintStartFrom to pintEndAt, so it yields the
                 ' last match in that span. The cache is not refreshed here.
-                laoDoc.Selection.End = pintEndAt
+                laoWord.Selection.End = pintEndAt
 
-                laoDoc.Selection.Start = pintStartFrom ' turns out this will work at just a location...
+                laoWord.Selection.Start = pintStartFrom ' turns out this will work at just a location...
 
                 Dim objToFind As Object = strToFind ' phrase to find
-                Dim oFind As Word.Find = laoDoc.Selection.Find
+                Dim oFind As Word.Find = laoWord.Selection.Find
 
                 Dim objMatchWholeWord As Object = True
                 Dim objForward As Object = False
@@ -458,8 +458,8 @@ Partial Public Class wrdAppl
                                            Forward:=objForward)
 
                 If oFound Then ' if the phrase is in the document.......
-                    pintStart = laoDoc.Selection.Start
-                    pintEnd = laoDoc.Selection.End
+                    pintStart = laoWord.Selection.Start
+                    pintEnd = laoWord.Selection.End
                 Else
                     pintStart = -1
                     pintEnd = -1
@@ -468,8 +468,8 @@ Partial Public Class wrdAppl
 
                 ' This is skipped when an exception is raised, which leaves the search span
                 ' selected.
-                laoDoc.Selection.Start = intStart
-                laoDoc.Selection.End = intEnd
+                laoWord.Selection.Start = intStart
+                laoWord.Selection.End = intEnd
             Catch ex As Exception
                 MsgBox("Find In Document error: " & ex.Message)
 
@@ -485,12 +485,12 @@ Partial Public Class wrdAppl
 
             blnRtrn = True
 
-            laoDoc.Selection.End = pintEnd
-            laoDoc.Selection.Start = pintStart
+            laoWord.Selection.End = pintEnd
+            laoWord.Selection.Start = pintStart
             ' Delete returns the count of units removed, and zero means nothing was deleted. The
             ' selection stays collapsed at the deletion point and the cache is not refreshed, so
             ' later cached offsets are off by the deleted length.
-            If laoDoc.Selection.Delete = 0 Then
+            If laoWord.Selection.Delete = 0 Then
                 blnRtrn = False
             End If
             Return blnRtrn
@@ -503,13 +503,13 @@ Partial Public Class wrdAppl
             ' if( pobjReference = "" ) this is not the greatest way to check this but it will have to do
             '   for now...
 
-            objRange = laoDoc.ActiveDocument.Range(pintPhraseStart, pintPhraseEnd)
+            objRange = laoWord.ActiveDocument.Range(pintPhraseStart, pintPhraseEnd)
             ' An empty reference lets Word number the footnote itself; anything else is used as
             ' the mark.
             If pobjReference = "" Then
-                laoDoc.ActiveDocument.Footnotes.Add(objRange, , pstrFootnote)
+                laoWord.ActiveDocument.Footnotes.Add(objRange, , pstrFootnote)
             Else
-                laoDoc.ActiveDocument.Footnotes.Add(objRange, pobjReference, pstrFootnote)
+                laoWord.ActiveDocument.Footnotes.Add(objRange, pobjReference, pstrFootnote)
             End If
             ' Positions after the note have shifted, so this refreshes the cache and leaves the
             ' whole document selected.
@@ -524,16 +524,16 @@ Partial Public Class wrdAppl
             ' if( pobjReference = "" ) this is not the greatest way to check this but it will have to do
             '   for now...
 
-            objRange = laoDoc.ActiveDocument.Range(pintPhraseStart, pintPhraseEnd)
+            objRange = laoWord.ActiveDocument.Range(pintPhraseStart, pintPhraseEnd)
             ' These settings are applied on every call and affect all endnotes in the document.
-            laoDoc.ActiveDocument.Endnotes.NumberStyle = Word.WdNoteNumberStyle.wdNoteNumberStyleArabic
-            laoDoc.ActiveDocument.Endnotes.StartingNumber = 1
+            laoWord.ActiveDocument.Endnotes.NumberStyle = Word.WdNoteNumberStyle.wdNoteNumberStyleArabic
+            laoWord.ActiveDocument.Endnotes.StartingNumber = 1
 
             If pobjReference = "" Then
 
-                laoDoc.ActiveDocument.Endnotes.Add(objRange, , pstrFootnote)
+                laoWord.ActiveDocument.Endnotes.Add(objRange, , pstrFootnote)
             Else
-                laoDoc.ActiveDocument.Endnotes.Add(objRange, pobjReference, pstrFootnote)
+                laoWord.ActiveDocument.Endnotes.Add(objRange, pobjReference, pstrFootnote)
             End If
             ' Positions after the note have shifted, so this refreshes the cache and leaves the
             ' whole document selected.
@@ -596,28 +596,28 @@ Partial Public Class wrdAppl
         End Function
 
         Public Sub GiveWordFocus()
-            laoDoc.Activate()
+            laoWord.Activate()
         End Sub
 
         Public Function GetSentences() As Microsoft.Office.Interop.Word.Sentences
-            Return laoDoc.Selection.Sentences
+            Return laoWord.Selection.Sentences
         End Function
 
         Public Function GetParagraphs() As Microsoft.Office.Interop.Word.Paragraphs
             Dim intSelStart As Integer
             Dim intSelEnd As Integer
-            intSelStart = laoDoc.Selection.Start
-            intSelEnd = laoDoc.Selection.End
+            intSelStart = laoWord.Selection.Start
+            intSelEnd = laoWord.Selection.End
             Call Me.InitSelectionToAll()
             ' Taken while the whole document is selected, so every paragraph is included. The
             ' cache keeps the whole-document text after the selection is restored.
-            GetParagraphs = laoDoc.Selection.Paragraphs
-            laoDoc.Selection.Start = intSelStart
-            laoDoc.Selection.End = intSelEnd
+            GetParagraphs = laoWord.Selection.Paragraphs
+            laoWord.Selection.Start = intSelStart
+            laoWord.Selection.End = intSelEnd
         End Function
 
         Public Function GetWordsNoProgressBar() As Microsoft.Office.Interop.Word.Words
-            Return laoDoc.Selection.Words
+            Return laoWord.Selection.Words
         End Function
 
         Public Function GetWords() As Microsoft.Office.Interop.Word.Range()
@@ -631,12 +631,12 @@ Partial Public Class wrdAppl
             ' after each word, so the word in hand is kept.
             mblnCancel = False
 
-            intMaxCount = laoDoc.Selection.Words.Count
+            intMaxCount = laoWord.Selection.Words.Count
             i = 0
             mpbar.InitBar(1, 100, 1, True)
 
             intPctDone = 1
-            For Each value In laoDoc.Selection.Words
+            For Each value In laoWord.Selection.Words
                 ' Maps progress onto 1 to 99; for example, i = 50 of 200 words gives 25.5, rounded
                 ' to 26. i counts only kept words, so skipped words hold the bar back.
                 intPctDone = Convert.ToInt32(i / intMaxCount * 98 + 1)
@@ -675,11 +675,11 @@ Partial Public Class wrdAppl
         ' return the word content of the current edit control / document
         Public Property Text() As String
             Get
-                Return Me.laoDoc.Selection.Text
+                Return Me.laoWord.Selection.Text
             End Get
             Set(ByVal pstrToPut As String)
                 ' Replaces the live selection's text without updating the cache.
-                Me.laoDoc.Selection.Text = pstrToPut
+                Me.laoWord.Selection.Text = pstrToPut
             End Set
         End Property
 
@@ -693,7 +693,7 @@ Partial Public Class wrdAppl
 
         Public ReadOnly Property RtfLength() As Integer
             Get
-                Return laoDoc.Selection.End - laoDoc.Selection.Start
+                Return laoWord.Selection.End - laoWord.Selection.Start
             End Get
         End Property
 
@@ -712,7 +712,7 @@ Partial Public Class wrdAppl
 
         ' set color of a range of characters here....
         Public Sub SetRangeColorByRange(ByRef rngWord As Range, ByVal pclrRange As System.Drawing.Color)
-            laoDoc.ActiveDocument.Range(Start:=rngWord.Start, End:=rngWord.End).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
+            laoWord.ActiveDocument.Range(Start:=rngWord.Start, End:=rngWord.End).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
         End Sub
 
         Public Sub SetRangeColor(ByVal pintStart As Integer, ByVal pintEnd As Integer, ByVal pclrRange As System.Drawing.Color)
@@ -722,23 +722,23 @@ Partial Public Class wrdAppl
             ' selection end. For example, end 500, text length 100 and offset 10 give 410.
             intLocStart = Me.intOriginalSelectionEnd - (Me.strOriginalText.Length - pintStart)
             intLocEnd = Me.intOriginalSelectionEnd - (Me.strOriginalText.Length - pintEnd)
-            laoDoc.ActiveDocument.Range(intLocStart, intLocEnd).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
+            laoWord.ActiveDocument.Range(intLocStart, intLocEnd).Font.Color = System.Drawing.ColorTranslator.ToOle(pclrRange)
         End Sub
 
         Public Function GetRangeColor(ByVal pintStart As Integer, ByVal pintEnd As Integer) As System.Drawing.Color
             ' Takes document positions, unlike SetRangeColor, which takes offsets into the cached
             ' text.
-            GetRangeColor = System.Drawing.ColorTranslator.FromOle(CInt(laoDoc.ActiveDocument.Range(pintStart, pintEnd).Font.Color))
+            GetRangeColor = System.Drawing.ColorTranslator.FromOle(CInt(laoWord.ActiveDocument.Range(pintStart, pintEnd).Font.Color))
         End Function
 
         Public Sub InsertTextIntoParagraph(ByRef paraForInsert As Global.Microsoft.Office.Interop.Word.Paragraph, _
             ByVal pintLocInRange As Integer, ByVal pstrText As String)
             ' pintLocInRange is relative to the paragraph start. The selection is collapsed there
             ' so InsertAfter adds text without replacing any.
-            laoDoc.Selection.Start = paraForInsert.Range.Start + pintLocInRange
-            laoDoc.Selection.End = paraForInsert.Range.Start + pintLocInRange
+            laoWord.Selection.Start = paraForInsert.Range.Start + pintLocInRange
+            laoWord.Selection.End = paraForInsert.Range.Start + pintLocInRange
 
-            laoDoc.Selection.InsertAfter(pstrText)
+            laoWord.Selection.InsertAfter(pstrText)
             ' Positions after the insertion have shifted, so this refreshes the cache and leaves
             ' the whole document selected.
             Call InitSelectionToAll()
@@ -751,7 +751,7 @@ Partial Public Class wrdAppl
 
             If Not paraToInsertBefore Is Nothing Then
                 ' Paragraphs.Add puts the new paragraph before the given range.
-                paraNew = laoDoc.ActiveDocument.Content.Paragraphs.Add(paraToInsertBefore.Range) ' this dows not have carriage return...
+                paraNew = laoWord.ActiveDocument.Content.Paragraphs.Add(paraToInsertBefore.Range) ' this dows not have carriage return...
             Else
                 paraNew = ReturnEmptyParagraphAtDocEnd()
             End If
@@ -762,20 +762,20 @@ Partial Public Class wrdAppl
             Dim intStart As Integer
             Dim intEnd As Integer
 
-            intStart = laoDoc.Selection.Start
-            intEnd = laoDoc.Selection.End
+            intStart = laoWord.Selection.Start
+            intEnd = laoWord.Selection.End
 
             Call InitSelectionToAll()
             ' The cache was refreshed before this insertion, so it lacks the new paragraph mark.
-            laoDoc.ActiveDocument.Content.InsertParagraphAfter()
+            laoWord.ActiveDocument.Content.InsertParagraphAfter()
 
-            laoDoc.Selection.Start = intStart
-            laoDoc.Selection.End = intEnd
+            laoWord.Selection.Start = intStart
+            laoWord.Selection.End = intEnd
         End Sub
 
         ' The document's last paragraph when it is empty, else a new empty one added at the end.
         Public Function ReturnEmptyParagraphAtDocEnd() As Global.Microsoft.Office.Interop.Word.Paragraph
-            Dim parasAll As Microsoft.Office.Interop.Word.Paragraphs = laoDoc.ActiveDocument.Content.Paragraphs
+            Dim parasAll As Microsoft.Office.Interop.Word.Paragraphs = laoWord.ActiveDocument.Content.Paragraphs
             If parasAll(parasAll.Count).Range.Text <> vbCr Then
                 AddEmptyParagraphAtDocEnd()
             End If
@@ -784,7 +784,7 @@ Partial Public Class wrdAppl
 
         ' Frames a note: a horizontal line (an inline shape) at the start of the paragraph.
         Public Sub InsertHorizontalLine(ByRef paraToFrame As Global.Microsoft.Office.Interop.Word.Paragraph)
-            Dim rngLine As Microsoft.Office.Interop.Word.Range = laoDoc.ActiveDocument.Range(paraToFrame.Range.Start, paraToFrame.Range.Start)
+            Dim rngLine As Microsoft.Office.Interop.Word.Range = laoWord.ActiveDocument.Range(paraToFrame.Range.Start, paraToFrame.Range.Start)
             rngLine.InlineShapes.AddHorizontalLineStandard(rngLine)
         End Sub
 
@@ -792,10 +792,10 @@ Partial Public Class wrdAppl
                 ByVal pintStart As Integer, ByVal pintEnd As Integer, ByVal pblnTorF As Boolean)
             ' Offsets are relative to the paragraph start; for example, a paragraph at 120 with 3
             ' and 7 covers 123 to 127.
-            laoDoc.Selection.Start = paraWithRangeToChange.Range.Start + pintStart
-            laoDoc.Selection.End = paraWithRangeToChange.Range.Start + pintEnd
+            laoWord.Selection.Start = paraWithRangeToChange.Range.Start + pintStart
+            laoWord.Selection.End = paraWithRangeToChange.Range.Start + pintEnd
 
-            laoDoc.Selection.Font.Superscript = pblnTorF
+            laoWord.Selection.Font.Superscript = pblnTorF
             ' Leaves the whole document selected and the cache refreshed, not the caller's
             ' selection.
             Call Me.InitSelectionToAll()
@@ -805,24 +805,24 @@ Partial Public Class wrdAppl
                     ByVal pintStart As Integer, ByVal pintEnd As Integer) As Boolean
             Dim intSStart As Integer
             Dim intSEnd As Integer
-            intSStart = laoDoc.Selection.Start
+            intSStart = laoWord.Selection.Start
             ' Saved so the caller's selection comes back; the cache is not touched.
-            intSEnd = laoDoc.Selection.End
-            laoDoc.Selection.Start = paraWithRangeToCheck.Range.Start + pintStart
-            laoDoc.Selection.End = paraWithRangeToCheck.Range.Start + pintEnd
+            intSEnd = laoWord.Selection.End
+            laoWord.Selection.Start = paraWithRangeToCheck.Range.Start + pintStart
+            laoWord.Selection.End = paraWithRangeToCheck.Range.Start + pintEnd
             ' Font.Superscript is an integer. A range that is only partly superscript returns an
             ' undefined value, which converts to True just like a fully superscript range.
-            IsRangeSuperscript = laoDoc.Selection.Font.Superscript
-            laoDoc.Selection.Start = intSStart
-            laoDoc.Selection.End = intSEnd
+            IsRangeSuperscript = laoWord.Selection.Font.Superscript
+            laoWord.Selection.Start = intSStart
+            laoWord.Selection.End = intSEnd
         End Function
 
         Public Sub RemoveParagraphBullets(rngParagraph As Microsoft.Office.Interop.Word.Range)
 
-            Me.laoDoc.Selection.Start = rngParagraph.Start
-            Me.laoDoc.Selection.End = rngParagraph.End
+            Me.laoWord.Selection.Start = rngParagraph.Start
+            Me.laoWord.Selection.End = rngParagraph.End
 
-            laoDoc.Selection.Range.ListFormat.RemoveNumbers()
+            laoWord.Selection.Range.ListFormat.RemoveNumbers()
             ' Leaves the whole document selected and the cache refreshed, not the caller's
             ' selection.
             Call InitSelectionToAll()
@@ -837,15 +837,15 @@ Partial Public Class wrdAppl
             Dim intStart As Integer
             Dim intEnd As Integer
 
-            intStart = laoDoc.Selection.Start
-            intEnd = laoDoc.Selection.End
+            intStart = laoWord.Selection.Start
+            intEnd = laoWord.Selection.End
             ' The cursor position reported is the selection end, not its start.
             pintCursorPosition = intEnd
 
             ' Only the first paragraph of a selection that spans several is returned.
-            paraLoc = laoDoc.Selection.Range.Paragraphs.Item(1)
+            paraLoc = laoWord.Selection.Range.Paragraphs.Item(1)
 
-            rngStart = laoDoc.ActiveDocument.Content
+            rngStart = laoWord.ActiveDocument.Content
             ' Content returns a fresh range, so moving its End leaves the document alone. The
             ' paragraph count from the document start to this paragraph's end is its 1-based
             ' index, for example 3 for the third paragraph.
@@ -854,16 +854,16 @@ Partial Public Class wrdAppl
 
             ' Refreshes the cache for the whole document, then gives the caller's selection back.
             Call InitSelectionToAll()
-            laoDoc.Selection.Start = intStart
-            laoDoc.Selection.End = intEnd
+            laoWord.Selection.Start = intStart
+            laoWord.Selection.End = intEnd
 
             Return paraLoc
         End Function
 
         Public Sub SetCursorInParagraph(ByVal pintLocation As Integer)
             ' pintLocation is an absolute document position, and the selection is collapsed there.
-            laoDoc.Selection.Start = pintLocation
-            laoDoc.Selection.End = pintLocation
+            laoWord.Selection.Start = pintLocation
+            laoWord.Selection.End = pintLocation
         End Sub
 
     End Structure ' OBJECT TO OPERATE IN WORD DOCUMENT SPACE ON TEXT ONLY....
